@@ -194,6 +194,11 @@ Public Class frmController
         End If
     End Sub
 
+    Private Sub frmController_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        'Record where the bar was grabbed, so that MouseMove keeps that point under the pointer
+        mouse_offset = New Point(-e.X, -e.Y)
+    End Sub
+
     Private Sub btnResumePlayback_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnResumePlayback.Click
         If InStr(wmPlayer.status.ToUpper, "PLAYING") > 0 Then Exit Sub
         wmPlayer.Ctlcontrols.play()
