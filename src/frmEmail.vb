@@ -29,7 +29,7 @@ Public Class frmEmail
             MessageBox.Show("The song request was sent.", "Song Request Notification", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.Close()
         Catch ex As Exception
-            MessageBox.Show("The song request could not be sent:" & vbNewLine & ex.Message, "Song Request Notification", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("The song request could not be sent:" & vbNewLine & ex.Message, "Song Request Failure", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 

@@ -110,7 +110,7 @@ Public Class objChannel
                     If CInt(ds.Tables(0).Rows(i).Item("Preset_Position").ToString) = intTmp + 1 Then
                         intTmp = CInt(ds.Tables(0).Rows(i).Item("Preset_Position").ToString)
                     Else
-                        intPrsts = CInt(ds.Tables(0).Rows(i).Item("Preset_Position").ToString)
+                        intPrsts = intTmp + 1
                         Exit For
                     End If
                 Next

@@ -345,7 +345,6 @@ Public Class objLogin
         strErrorMsg = DBAccess.ErrorMsg
         If strErrorMsg.Trim() = "" AndAlso Not RSet Is Nothing AndAlso RSet.Tables(0).Rows.Count > 0 Then
             strAccessCode = RSet.Tables(0).Rows(0).Item("Filter_Password").ToString()
-            strAccessCode = EncryptDecrypt(strAccessCode)
         Else
             strAccessCode = ""
         End If
@@ -761,7 +760,7 @@ Public Class objLogin
                 strSQL = "SELECT Artist_Name, Song_Title " & _
                                     "   FROM xmNotifyMe" & _
                                     "    WHERE UCase(Login_ID)='" & Replace(strLogin.ToUpper(), "'", "''") & "'" & _
-                                    "      AND Featured_Artist<>1 Or IsNull(Featured_Artist)=True" & _
+                                    "      AND (Featured_Artist<>1 Or IsNull(Featured_Artist)=True)" & _
                                     "    ORDER BY Artist_Name, Song_Title"
         End Select
         RsetXM = ImportDBAccess.RetrieveRecords(strSQL)
