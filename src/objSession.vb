@@ -653,8 +653,8 @@ Cleanup:
                     strChannelID = Integer.Parse(strChannelID, System.Globalization.CultureInfo.InvariantCulture).ToString(System.Globalization.CultureInfo.InvariantCulture)
 
                     'Get the channel name
-                    intNamePos = InStr(InStr(intNumPos, strData, ","), strData, "name:") + 6
-                    intEndPos = InStr(intNamePos, strData, ",")
+                    intNamePos = InStr(InStr(intNumPos, strData, ","), strData, "name:") + 7
+                    intEndPos = InStr(intNamePos, strData, Chr(34) & ",")
                     strChannel = Mid(strData, intNamePos, intEndPos - intNamePos)
                     strChannel = Replace(Replace(strChannel, "'", Chr(34)).Trim, "- XL", "").Trim
 

@@ -52,6 +52,35 @@ Public Module Helpers
         Return captions
     End Function
 
+    ' Pumps the message loop (timers, background workers) until the condition holds, for 20 s at most.
+    Public Function WaitFor(ByVal condition As Func(Of Boolean)) As Boolean
+        Dim dtEnd As Date = Now.AddSeconds(20)
+        Do Until condition() OrElse Now > dtEnd
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Return condition()
+    End Function
+
+    ' Logs in through frmLogin as a user does, on a fresh database, and returns the Smart Bar.
+    Public Function LogIn(ByVal strUser As String, ByVal strPassword As String) As frmController
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        FreshDatabase()
+        Dim frm As New frmLogin
+        frm.Show()
+        frm.Controls.Find("txtUserID", True)(0).Text = strUser
+        frm.Controls.Find("txtPassword", True)(0).Text = strPassword
+        Click(frm, "btnLoginAcct")
+        Return Application.OpenForms.OfType(Of frmController).Last()
+    End Function
+
+    ' Closes every form the test left open, as the program's own exit would not return.
+    Public Sub CloseForms()
+        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
+            frm.Dispose()
+        Next
+    End Sub
+
     ' Clicks a button of a form, as the user does.
     Public Sub Click(ByVal frm As Form, ByVal strButton As String)
         CType(frm.Controls.Find(strButton, True)(0), Button).PerformClick()
