@@ -129,7 +129,7 @@ Public Class frmConfiguration
             If (.AlarmTime).ToShortTimeString.ToString.Trim = "" Then
                 dtTime.Value = Now.AddHours(1)
             Else
-                dtTime.Text = .AlarmTime
+                dtTime.Value = .AlarmTime
             End If
 
             ' Setting Text to a matching item selects that item and rebuilds the channel list for
@@ -193,7 +193,7 @@ Public Class frmConfiguration
                 ' dereferenced directly.
                 loginObj.AlarmCategory = cboCategory.SelectedItem.ItemText.ToString()
                 loginObj.AlarmChannel = CInt(cboChannel.SelectedItem.ItemValue.ToString)
-                loginObj.AlarmTime = CDate(dtTime.Text.Trim)
+                loginObj.AlarmTime = dtTime.Value
         End Select
 
         intURC = loginObj.UpdateUserConfig(intWhichTab)

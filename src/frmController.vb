@@ -416,7 +416,7 @@ Public Class frmController
 
 #Region " Timer Events "
     Private Sub tmrAwaken_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrAwaken.Tick
-        If Format(Now, "hh:mm:ss") = Format(loginObj.AlarmTime, "hh:mm:ss") Then
+        If Format(Now, "HH:mm:ss") = Format(loginObj.AlarmTime, "HH:mm:ss") Then
             'The following code was added to prevent the alarm initiated channel from being grayed-out from the WhatsOn Display
             intLastChannel = channelObj.ChannelID
             DisableAlarm(loginObj.AlarmChannel)

@@ -92,7 +92,7 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
-    Public Sub ChannelsAreBlockedListedAndUnblockedBehindTheAccessCode()
+    Public Sub ChannelsAreBlockedListedAndUnblocked()
         FreshDatabaseWithChannels()
         Dim login As New objLogin(DJ, "pw", 0)
         Assert.Equal({"XM 47 - Fine Tuning|Rock|Eclectic"}, login.ExplicitChannelsList.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
@@ -106,11 +106,6 @@ Public Class DatabaseTests
         Assert.Equal(0, ch.DeleteFromBlockedChannels("8,47,", DJ))
         login.RefreshLists()
         Assert.Empty(login.BlockedChannelsList.Tables(0).Rows)
-
-        ' frmController compares the typed code, passed through EncryptDecrypt, with FilteringAccessCode
-        login.FilteringAccessCode = "abc123"
-        Assert.Equal(login.EncryptDecrypt("abc123"), login.FilteringAccessCode)
-        Assert.Equal(login.EncryptDecrypt("abc123"), New objLogin(DJ, "pw", 0).FilteringAccessCode)
     End Sub
 
     <Fact>
@@ -198,9 +193,9 @@ Public Class DatabaseTests
         End Using
         Dim login As New objLogin(DJ, "pw", 0)
 
-        Assert.Equal({"Import Notification"}, MessageBoxCaptions(Sub() login.ImportPrevSelectionsList("Memory")))
-        MessageBoxCaptions(Sub() login.ImportPrevSelectionsList("Notify_Me"))
-        MessageBoxCaptions(Sub() login.ImportPrevSelectionsList("Notify_Me"))
+        Assert.Equal({"Import Notification"}, Dialogs(Sub() login.ImportPrevSelectionsList("Memory")))
+        Dialogs(Sub() login.ImportPrevSelectionsList("Notify_Me"))
+        Dialogs(Sub() login.ImportPrevSelectionsList("Notify_Me"))
         Assert.Equal({"Chic|Le Freak|C""est Chic"}, login.MemoryItemsList.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
         Assert.Equal({"Blondie|Call Me|0", "Heart|Barracuda|0"}, login.NMList.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
     End Sub

@@ -30,17 +30,15 @@ Public Module Helpers
         Return ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToList()
     End Function
 
-    ' Runs the action; every message box it shows is closed at once (as by its first button)
-    ' and its caption recorded.
-    Public Function MessageBoxCaptions(ByVal action As Action) As List(Of String)
+    ' Runs the action; every dialog it shows is recorded by its caption and answered: by the
+    ' answer given, else closed (a message box as by its first button).
+    Public Function Dialogs(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing) As List(Of String)
         Dim captions As New List(Of String)
         Dim tmr As New Timer With {.Interval = 50}
         AddHandler tmr.Tick, Sub()
-                                 For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                     If frm.GetType().Name.Contains("MessageBox") Then
-                                         captions.Add(frm.Text)
-                                         frm.Close()
-                                     End If
+                                 For Each frm As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso f.Visible).ToList()
+                                     captions.Add(frm.Text)
+                                     If answer Is Nothing Then frm.Close() Else answer(frm)
                                  Next
                              End Sub
         tmr.Start()
@@ -52,9 +50,10 @@ Public Module Helpers
         Return captions
     End Function
 
-    ' Pumps the message loop (timers, background workers) until the condition holds, for 20 s at most.
-    Public Function WaitFor(ByVal condition As Func(Of Boolean)) As Boolean
-        Dim dtEnd As Date = Now.AddSeconds(20)
+    ' Pumps the message loop (timers, background workers) until the condition holds, for so many
+    ' seconds at most.
+    Public Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal intSeconds As Integer = 20) As Boolean
+        Dim dtEnd As Date = Now.AddSeconds(intSeconds)
         Do Until condition() OrElse Now > dtEnd
             Application.DoEvents()
             Threading.Thread.Sleep(20)
@@ -62,10 +61,9 @@ Public Module Helpers
         Return condition()
     End Function
 
-    ' Logs in through frmLogin as a user does, on a fresh database, and returns the Smart Bar.
+    ' Logs in through frmLogin as a user does, and returns the Smart Bar.
     Public Function LogIn(ByVal strUser As String, ByVal strPassword As String) As frmController
         Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-        FreshDatabase()
         Dim frm As New frmLogin
         frm.Show()
         frm.Controls.Find("txtUserID", True)(0).Text = strUser

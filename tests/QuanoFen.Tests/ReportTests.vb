@@ -6,7 +6,7 @@ Public Class ReportTests
         Dim strPdf As String = Path.Combine(Application.StartupPath, "Playlists", "dj", strFile)
         File.Delete(strPdf)
         Using frm As New frmReportGenerator With {.strLogin = DJ, .strRpt = strRpt, .playlistObj = playlist}
-            MessageBoxCaptions(Sub() frm.Show())
+            Dialogs(Sub() frm.Show())
         End Using
         Return File.ReadAllText(strPdf, Text.Encoding.GetEncoding("ISO-8859-1"))
     End Function

@@ -78,32 +78,4 @@ Public Class SessionTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub ANewUserLandsOnTheSmartBarPlayingChannel7WithItsSong()
-        Try
-            Dim bar As frmController = LogIn(USER, PASSWORD)
-            Assert.True(WaitFor(Function() bar.wmPlayer.status = "Playing" AndAlso bar.lblNowPlaying.Text.StartsWith("Now Playing:  ")))
-            Assert.Equal(7, bar.channelObj.ChannelID)
-            Assert.EndsWith("/stream/ch7-high.asx", bar.wmPlayer.URL)
-            Assert.Contains(bar.selectionObj.SongTitle, bar.lblNowPlaying.Text)
-            Assert.NotEqual("", bar.selectionObj.SongTitle)
-        Finally
-            CloseForms()
-        End Try
-    End Sub
-
-    <Fact>
-    Public Sub TheProgramScheduleShowsThePickedWeekday()
-        Try
-            Dim bar As frmController = LogIn(USER, PASSWORD)
-            bar.cMenuProgrammingSubB.PerformClick()
-            Dim schedule As frmProgramSchedule = Application.OpenForms.OfType(Of frmProgramSchedule).Single()
-            schedule.cboWeekdays.SelectedIndex = 0
-            Assert.Equal({"Jazz|70|XM70: Morning Jazz|9:00am|Two hours of standards.", "Rock|46|XM46: Lunch & Rock|12:00pm|Classic rock at midday."}, _
-                         CType(CType(schedule.gridSchedule.DataSource, BindingSource).DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
-        Finally
-            CloseForms()
-        End Try
-    End Sub
-
 End Class

@@ -1,0 +1,133 @@
+' The Smart Bar as a user drives it: frmLogin hands over to frmController, which plays through the
+' service stand-in that tests/run starts.
+Public Class SmartBarTests
+    Private Const USER As String = "listener@example.com"
+    Private Const PASSWORD As String = "radio123"
+
+    <Fact>
+    Public Sub ANewUserLandsOnTheSmartBarPlayingChannel7WithItsSong()
+        Try
+            FreshDatabase()
+            Dim bar As frmController = LogIn(USER, PASSWORD)
+            Assert.True(WaitFor(Function() bar.wmPlayer.status = "Playing" AndAlso bar.lblNowPlaying.Text.StartsWith("Now Playing:  ")))
+            Assert.Equal(7, bar.channelObj.ChannelID)
+            Assert.EndsWith("/stream/ch7-high.asx", bar.wmPlayer.URL)
+            Assert.Contains(bar.selectionObj.SongTitle, bar.lblNowPlaying.Text)
+            Assert.NotEqual("", bar.selectionObj.SongTitle)
+        Finally
+            CloseForms()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheProgramScheduleShowsThePickedWeekday()
+        Try
+            FreshDatabase()
+            Dim bar As frmController = LogIn(USER, PASSWORD)
+            bar.cMenuProgrammingSubB.PerformClick()
+            Dim schedule As frmProgramSchedule = Application.OpenForms.OfType(Of frmProgramSchedule).Single()
+            schedule.cboWeekdays.SelectedIndex = 0
+            Assert.Equal({"Jazz|70|XM70: Morning Jazz|9:00am|Two hours of standards.", "Rock|46|XM46: Lunch & Rock|12:00pm|Classic rock at midday."}, _
+                         CType(CType(schedule.gridSchedule.DataSource, BindingSource).DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
+        Finally
+            CloseForms()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ANotifyMeAlertTakesTheUserToTheChannelPlayingTheSong()
+        Try
+            FreshDatabase()
+            Dim bar As frmController = LogIn(USER, PASSWORD)
+            Assert.True(WaitFor(Function() bar.wmPlayer.status = "Playing"))
+            Dim playing As DataRow = bar.connObj.ParseXMLData(bar.connObj.DetermineChannelData("all"), True).Select("XM = 46")(0)
+            Assert.Equal(0, bar.selectionObj.AddSelection(USER, "NOTIFY_ME", playing("Artist").ToString(), playing("Song").ToString()))
+            bar.loginObj.RefreshLists()
+
+            Dim alerts As List(Of String) = Dialogs(Sub() WaitFor(Function() bar.channelObj.ChannelID = 46), _
+                                                    Sub(frm) CType(frm, frmPopupSelection).btnGoTo.PerformClick())
+            Assert.Equal({"NotifyMe!"}, alerts)
+            Assert.Equal(46, bar.channelObj.ChannelID)
+            Assert.EndsWith("/stream/ch46-high.asx", bar.wmPlayer.URL)
+            Assert.Equal(1, CInt(bar.loginObj.NMList.Tables(0).Rows(0)("Notified")))
+        Finally
+            CloseForms()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ALockedChannelFilterOpensOnlyWithItsAccessCodeAfterANewLogin()
+        Try
+            FreshDatabase()
+            Dim bar As frmController = LogIn(USER, PASSWORD)
+            bar.loginObj.ChannelFilteringEnabled = True
+            bar.loginObj.ChannelFilteringLocked = True
+            bar.loginObj.FilteringAccessCode = "abc123"
+            bar.loginObj.SetLastAccessed(7, 20)
+            CloseForms()
+
+            bar = LogIn(USER, PASSWORD)
+            For Each strCode As String In {"", "wrong", "abc123"}
+                Dim captions As List(Of String) = Dialogs(Sub() bar.btnBlocked.PerformClick(), _
+                    Sub(frm)
+                        If TypeOf frm Is frmInputbox Then CType(frm, frmInputbox).txtEntry.Text = strCode
+                        If TypeOf frm Is frmInputbox Then CType(frm, frmInputbox).btnOK.PerformClick() Else frm.Close()
+                    End Sub)
+                Assert.Equal(If(strCode = "abc123", {"Enter Access Code"}, {"Enter Access Code", "Invalid Filtering Access Code"}), captions)
+            Next
+            Assert.Single(Application.OpenForms.OfType(Of frmManageFiltering))
+        Finally
+            CloseForms()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AwakenSettingsSavedInTheConfigurationAreShownThereAfterANewLogin()
+        Try
+            FreshDatabase()
+            Dim cfg As frmConfiguration = OpenConfiguration(LogIn(USER, PASSWORD))
+            cfg.tabCtrl.SelectedTab = cfg.tabAwaken
+            cfg.cboCategory.Text = "Rock"
+            cfg.cboChannel.SelectedItem = cfg.cboChannel.Items.Cast(Of ExtendedComboboxItem).Single(Function(i) i.ItemValue = 46)
+            cfg.dtTime.Value = Today.AddHours(7.5)
+            Assert.Equal({"User Configuration Notification"}, Dialogs(Sub() cfg.btnSave.PerformClick()))
+            CloseForms()
+
+            Dim bar As frmController = LogIn(USER, PASSWORD)
+            Assert.Equal(46, bar.loginObj.AlarmChannel)
+            Assert.Empty(Dialogs(Sub() cfg = OpenConfiguration(bar)))
+            Assert.Equal(New TimeSpan(7, 30, 0), cfg.dtTime.Value.TimeOfDay)
+            Assert.Equal("Rock", cfg.cboCategory.Text)
+            Assert.Equal(46, CType(cfg.cboChannel.SelectedItem, ExtendedComboboxItem).ItemValue)
+        Finally
+            CloseForms()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AwakenSleepsUntilTheAlarmTimeThenPlaysTheAlarmChannel()
+        Try
+            FreshDatabase()
+            Dim bar As frmController = LogIn(USER, PASSWORD)
+            Assert.True(WaitFor(Function() bar.wmPlayer.status = "Playing"))
+            bar.loginObj.AlarmChannel = 46
+            bar.loginObj.AlarmTime = Now.AddHours(12).AddSeconds(2)
+            bar.btnAwaken.PerformClick()
+            Assert.Equal("QuanoFen (Awaken Mode Enabled)", bar.NotifyIcon2.Text)
+            Assert.False(WaitFor(Function() bar.wmPlayer.status = "Playing", 4))
+
+            bar.loginObj.AlarmTime = Now.AddSeconds(2)
+            Assert.True(WaitFor(Function() bar.wmPlayer.status = "Playing"))
+            Assert.Equal(46, bar.channelObj.ChannelID)
+            Assert.EndsWith("/stream/ch46-high.asx", bar.wmPlayer.URL)
+        Finally
+            CloseForms()
+        End Try
+    End Sub
+
+    Private Shared Function OpenConfiguration(ByVal bar As frmController) As frmConfiguration
+        bar.btnConfig.PerformClick()
+        Return Application.OpenForms.OfType(Of frmConfiguration).Single()
+    End Function
+
+End Class
