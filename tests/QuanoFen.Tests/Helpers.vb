@@ -56,7 +56,7 @@ Public Module Helpers
         Dim dtEnd As Date = Now.AddSeconds(intSeconds)
         Do Until condition() OrElse Now > dtEnd
             Application.DoEvents()
-            Threading.Thread.Sleep(20)
+            Threading.Thread.Sleep(2)
         Loop
         Return condition()
     End Function
@@ -77,6 +77,14 @@ Public Module Helpers
         For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
             frm.Dispose()
         Next
+    End Sub
+
+    ' The service stand-in moves each channel on to its next song every three minutes: this waits
+    ' out the last half minute before a change, so that what a test reads plays on a while.
+    Public Sub AwayFromASongChange()
+        Do While (Date.UtcNow - New Date(2000, 1, 1)).TotalSeconds Mod 180 > 150
+            Threading.Thread.Sleep(500)
+        Loop
     End Sub
 
     ' Clicks a button of a form, as the user does.

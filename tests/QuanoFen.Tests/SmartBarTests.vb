@@ -40,6 +40,7 @@ Public Class SmartBarTests
             FreshDatabase()
             Dim bar As frmController = LogIn(USER, PASSWORD)
             Assert.True(WaitFor(Function() bar.wmPlayer.status = "Playing"))
+            AwayFromASongChange()
             Dim playing As DataRow = bar.connObj.ParseXMLData(bar.connObj.DetermineChannelData("all"), True).Select("XM = 46")(0)
             Assert.Equal(0, bar.selectionObj.AddSelection(USER, "NOTIFY_ME", playing("Artist").ToString(), playing("Song").ToString()))
             bar.loginObj.RefreshLists()
@@ -120,6 +121,32 @@ Public Class SmartBarTests
             Assert.True(WaitFor(Function() bar.wmPlayer.status = "Playing"))
             Assert.Equal(46, bar.channelObj.ChannelID)
             Assert.EndsWith("/stream/ch46-high.asx", bar.wmPlayer.URL)
+        Finally
+            CloseForms()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub APlaylistRecordsTheSongsOfItsChannel()
+        Try
+            FreshDatabase()
+            Dim bar As frmController = LogIn(USER, PASSWORD)
+            Assert.True(WaitFor(Function() bar.wmPlayer.status = "Playing"))
+            bar.cMenuPlaylistSubA.PerformClick()
+            Dim frm As frmPlaylist = Application.OpenForms.OfType(Of frmPlaylist).Single()
+            frm.txtName.Text = "Rock Hour"
+            frm.cboCategory.SelectedItem = frm.cboCategory.Items.Cast(Of ExtendedComboboxItem).Single(Function(i) i.ItemText = "Rock")
+            frm.cboDuration.SelectedIndex = 0
+            Assert.Equal({"Playlist Management Notification"}, Dialogs(Sub() frm.btnApply.PerformClick()))
+            Assert.Equal(46, bar.playlistObj.PlaylistChannel)
+            Assert.True(WaitFor(Function() bar.loginObj.LoggingEnabled))
+
+            AwayFromASongChange()
+            bar.RefreshPlayback(bar.channelObj.ChannelID)
+            Dim playing As DataRow = bar.connObj.ParseXMLData(bar.connObj.DetermineChannelData("all"), True).Select("XM = 46")(0)
+            Assert.True(WaitFor(Function() New objPlaylist(USER, "", bar.playlistObj.ArchiveID).PlaylistItems.Tables(0).Rows.Count = 1))
+            Dim item As DataRow = New objPlaylist(USER, "", bar.playlistObj.ArchiveID).PlaylistItems.Tables(0).Rows(0)
+            Assert.Equal(playing("Artist") & " - " & playing("Song"), item("Artist") & " - " & item("Song"))
         Finally
             CloseForms()
         End Try
