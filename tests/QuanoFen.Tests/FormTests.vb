@@ -10,4 +10,16 @@ Public Class FormTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ASongPopupShowsTheSelectionAndClosesByItself()
+        Using frm As New frmPopupSelection With {.caller = "", .strA = "Chic", .strS = "Le Freak", .strCh = "XM 7: The 70S", .intDuration = 1}
+            Dim watch As Stopwatch = Stopwatch.StartNew()
+            frm.ShowDialog()
+            Assert.InRange(watch.ElapsedMilliseconds, 900, 5000)
+            Assert.Equal("XM 7: The 70S|Chic|Le Freak", frm.lblChannel.Text & "|" & frm.lblArtist.Text & "|" & frm.lblSong.Text)
+            Assert.False(frm.btnGoTo.Visible)
+            Assert.False(frm.blnResponse)
+        End Using
+    End Sub
+
 End Class

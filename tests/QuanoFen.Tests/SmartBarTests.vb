@@ -152,6 +152,19 @@ Public Class SmartBarTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub BypassLoginLogsInWithTheSavedDefaultLogin()
+        FreshDatabase()
+        Dim saved As New objLogin(USER, PASSWORD, 1)
+        Using program As Process = Process.Start(New ProcessStartInfo("mono", "QuanoFen.exe /bypasslogin") With {.UseShellExecute = False, .WorkingDirectory = Application.StartupPath})
+            Try
+                Assert.True(WaitFor(Function() New objDatabaseAccess().RetrieveRecords("SELECT Channel_ID FROM xmodChannels WHERE Channel_ID = 7")?.Tables(0).Rows.Count = 1, 60))
+            Finally
+                program.Kill()
+            End Try
+        End Using
+    End Sub
+
     Private Shared Function OpenConfiguration(ByVal bar As frmController) As frmConfiguration
         bar.btnConfig.PerformClick()
         Return Application.OpenForms.OfType(Of frmConfiguration).Single()
