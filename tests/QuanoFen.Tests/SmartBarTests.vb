@@ -57,6 +57,32 @@ Public Class SmartBarTests
     End Sub
 
     <Fact>
+    Public Sub AFeaturedArtistAlertClosedLeavesTheChannelAsItIs()
+        Try
+            FreshDatabase()
+            Dim bar As frmController = LogIn(USER, PASSWORD)
+            Assert.True(WaitFor(Function() bar.wmPlayer.status = "Playing"))
+            AwayFromASongChange()
+            Dim playing As DataRow = bar.connObj.ParseXMLData(bar.connObj.DetermineChannelData("all"), True).Select("XM = 70")(0)
+            Assert.Equal(0, bar.selectionObj.AddSelection(USER, "FEATURED_ARTIST", playing("Artist").ToString()))
+            bar.loginObj.FeaturedArtistEnabled = True
+            bar.loginObj.RefreshLists()
+
+            Dim strChannel As String = ""
+            Dim alerts As List(Of String) = Dialogs(Sub() WaitFor(Function() strChannel <> ""), _
+                Sub(frm)
+                    strChannel = CType(frm, frmPopupSelection).lblChannel.Text
+                    CType(frm, frmPopupSelection).btnClose.PerformClick()
+                End Sub)
+            Assert.Equal({"Featured Artist"}, alerts)
+            Assert.Equal("XM 70: Real Jazz", strChannel)
+            Assert.Equal(7, bar.channelObj.ChannelID)
+        Finally
+            CloseForms()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ALockedChannelFilterOpensOnlyWithItsAccessCodeAfterANewLogin()
         Try
             FreshDatabase()
