@@ -83,7 +83,7 @@ Public Class DatabaseTests
         Assert.Equal(0, ch.AddToPresets(8, DJ))
         login.RefreshLists()
         Assert.Equal({"7|1|The 70S|Seventies hits|Decades", "8|2|The 80S|Eighties hits|Decades", "46|5|Top Tracks|Classic rock|Rock"}, _
-                     login.PresetsList.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
+                     Lines(login.PresetsList.Tables(0)))
 
         Assert.Equal(0, ch.DeleteFromPresets(1, DJ))
         Assert.Equal(0, ch.RepositionPreset(5, 31, DJ))
@@ -95,14 +95,14 @@ Public Class DatabaseTests
     Public Sub ChannelsAreBlockedListedAndUnblocked()
         FreshDatabaseWithChannels()
         Dim login As New objLogin(DJ, "pw", 0)
-        Assert.Equal({"XM 47 - Fine Tuning|Rock|Eclectic"}, login.ExplicitChannelsList.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
+        Assert.Equal({"XM 47 - Fine Tuning|Rock|Eclectic"}, Lines(login.ExplicitChannelsList.Tables(0)))
         Dim ch As New objChannel(7)
         Assert.Equal(0, ch.AddToBlockedChannelsList(47, DJ))
         Assert.Equal(151, ch.AddToBlockedChannelsList(47, DJ))
         Assert.Equal(0, ch.AddToBlockedChannelsList(8, DJ))
         login.RefreshLists()
         Assert.Equal({"XM 8 - The 80S|Decades|Eighties hits|0", "XM 47 - Fine Tuning|Rock|Eclectic|1"}, _
-                     login.BlockedChannelsList.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
+                     Lines(login.BlockedChannelsList.Tables(0)))
         Assert.Equal(0, ch.DeleteFromBlockedChannels("8,47,", DJ))
         login.RefreshLists()
         Assert.Empty(login.BlockedChannelsList.Tables(0).Rows)
@@ -119,9 +119,9 @@ Public Class DatabaseTests
         Assert.Equal(0, sel.AddSelection(DJ, "FEATURED_ARTIST", "Queen", "", "", "Queen + Adam Lambert", ""))
         Assert.Equal(209, sel.AddSelection(DJ, "FEATURED_ARTIST", "Queen"))
         login.RefreshLists()
-        Assert.Equal({"Guns N"" Roses|Patience|Lies"}, login.MemoryItemsList.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
-        Assert.Equal({"Donna Summer|Hot Stuff|0"}, login.NMList.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
-        Assert.Equal({"Queen|Queen + Adam Lambert||0"}, login.FeaturedArtistsList.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
+        Assert.Equal({"Guns N"" Roses|Patience|Lies"}, Lines(login.MemoryItemsList.Tables(0)))
+        Assert.Equal({"Donna Summer|Hot Stuff|0"}, Lines(login.NMList.Tables(0)))
+        Assert.Equal({"Queen|Queen + Adam Lambert||0"}, Lines(login.FeaturedArtistsList.Tables(0)))
 
         Assert.Equal(0, login.ModifySelectionNotification("Notify_Me", "Donna Summer", "Hot Stuff"))
         login.RefreshLists()
@@ -196,8 +196,8 @@ Public Class DatabaseTests
         Assert.Equal({"Import Notification"}, Dialogs(Sub() login.ImportPrevSelectionsList("Memory")))
         Dialogs(Sub() login.ImportPrevSelectionsList("Notify_Me"))
         Dialogs(Sub() login.ImportPrevSelectionsList("Notify_Me"))
-        Assert.Equal({"Chic|Le Freak|C""est Chic"}, login.MemoryItemsList.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
-        Assert.Equal({"Blondie|Call Me|0", "Heart|Barracuda|0"}, login.NMList.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
+        Assert.Equal({"Chic|Le Freak|C""est Chic"}, Lines(login.MemoryItemsList.Tables(0)))
+        Assert.Equal({"Blondie|Call Me|0", "Heart|Barracuda|0"}, Lines(login.NMList.Tables(0)))
     End Sub
 
 End Class

@@ -26,8 +26,12 @@ Public Module Helpers
 
     ' The rows of a query, each row's fields joined by "|".
     Public Function Rows(ByVal strSQL As String) As List(Of String)
-        Dim ds As DataSet = New objDatabaseAccess().RetrieveRecords(strSQL)
-        Return ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToList()
+        Return Lines(New objDatabaseAccess().RetrieveRecords(strSQL).Tables(0))
+    End Function
+
+    ' The rows of a table, each row's fields joined by "|".
+    Public Function Lines(ByVal dt As DataTable) As List(Of String)
+        Return dt.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToList()
     End Function
 
     ' Runs the action; every dialog it shows is recorded by its caption and answered: by the

@@ -28,7 +28,7 @@ Public Class SmartBarTests
             Dim schedule As frmProgramSchedule = Application.OpenForms.OfType(Of frmProgramSchedule).Single()
             schedule.cboWeekdays.SelectedIndex = 0
             Assert.Equal({"Jazz|70|XM70: Morning Jazz|9:00am|Two hours of standards.", "Rock|46|XM46: Lunch & Rock|12:00pm|Classic rock at midday."}, _
-                         CType(CType(schedule.gridSchedule.DataSource, BindingSource).DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
+                         Lines(CType(CType(schedule.gridSchedule.DataSource, BindingSource).DataSource, DataTable)))
         Finally
             CloseForms()
         End Try
@@ -37,11 +37,8 @@ Public Class SmartBarTests
     <Fact>
     Public Sub ANotifyMeAlertTakesTheUserToTheChannelPlayingTheSong()
         Try
-            FreshDatabase()
-            Dim bar As frmController = LogIn(USER, PASSWORD)
-            Assert.True(WaitFor(Function() bar.wmPlayer.status = "Playing"))
-            AwayFromASongChange()
-            Dim playing As DataRow = bar.connObj.ParseXMLData(bar.connObj.DetermineChannelData("all"), True).Select("XM = 46")(0)
+            Dim bar As frmController = PlayingBar()
+            Dim playing As DataRow = NowOn(bar, 46)
             Assert.Equal(0, bar.selectionObj.AddSelection(USER, "NOTIFY_ME", playing("Artist").ToString(), playing("Song").ToString()))
             bar.loginObj.RefreshLists()
 
@@ -59,11 +56,8 @@ Public Class SmartBarTests
     <Fact>
     Public Sub AFeaturedArtistAlertClosedLeavesTheChannelAsItIs()
         Try
-            FreshDatabase()
-            Dim bar As frmController = LogIn(USER, PASSWORD)
-            Assert.True(WaitFor(Function() bar.wmPlayer.status = "Playing"))
-            AwayFromASongChange()
-            Dim playing As DataRow = bar.connObj.ParseXMLData(bar.connObj.DetermineChannelData("all"), True).Select("XM = 70")(0)
+            Dim bar As frmController = PlayingBar()
+            Dim playing As DataRow = NowOn(bar, 70)
             Assert.Equal(0, bar.selectionObj.AddSelection(USER, "FEATURED_ARTIST", playing("Artist").ToString()))
             bar.loginObj.FeaturedArtistEnabled = True
             bar.loginObj.RefreshLists()
@@ -134,9 +128,7 @@ Public Class SmartBarTests
     <Fact>
     Public Sub AwakenSleepsUntilTheAlarmTimeThenPlaysTheAlarmChannel()
         Try
-            FreshDatabase()
-            Dim bar As frmController = LogIn(USER, PASSWORD)
-            Assert.True(WaitFor(Function() bar.wmPlayer.status = "Playing"))
+            Dim bar As frmController = PlayingBar()
             bar.loginObj.AlarmChannel = 46
             bar.loginObj.AlarmTime = Now.AddHours(12).AddSeconds(2)
             bar.btnAwaken.PerformClick()
@@ -155,9 +147,7 @@ Public Class SmartBarTests
     <Fact>
     Public Sub APlaylistRecordsTheSongsOfItsChannel()
         Try
-            FreshDatabase()
-            Dim bar As frmController = LogIn(USER, PASSWORD)
-            Assert.True(WaitFor(Function() bar.wmPlayer.status = "Playing"))
+            Dim bar As frmController = PlayingBar()
             bar.cMenuPlaylistSubA.PerformClick()
             Dim frm As frmPlaylist = Application.OpenForms.OfType(Of frmPlaylist).Single()
             frm.txtName.Text = "Rock Hour"
@@ -167,9 +157,8 @@ Public Class SmartBarTests
             Assert.Equal(46, bar.playlistObj.PlaylistChannel)
             Assert.True(WaitFor(Function() bar.loginObj.LoggingEnabled))
 
-            AwayFromASongChange()
+            Dim playing As DataRow = NowOn(bar, 46)
             bar.RefreshPlayback(bar.channelObj.ChannelID)
-            Dim playing As DataRow = bar.connObj.ParseXMLData(bar.connObj.DetermineChannelData("all"), True).Select("XM = 46")(0)
             Assert.True(WaitFor(Function() New objPlaylist(USER, "", bar.playlistObj.ArchiveID).PlaylistItems.Tables(0).Rows.Count = 1))
             Dim item As DataRow = New objPlaylist(USER, "", bar.playlistObj.ArchiveID).PlaylistItems.Tables(0).Rows(0)
             Assert.Equal(playing("Artist") & " - " & playing("Song"), item("Artist") & " - " & item("Song"))
@@ -190,6 +179,20 @@ Public Class SmartBarTests
             End Try
         End Using
     End Sub
+
+    ' A new user on a fresh database, logged in and playing.
+    Private Shared Function PlayingBar() As frmController
+        FreshDatabase()
+        Dim bar As frmController = LogIn(USER, PASSWORD)
+        Assert.True(WaitFor(Function() bar.wmPlayer.status = "Playing"))
+        Return bar
+    End Function
+
+    ' What the channel plays now, and for a while yet.
+    Private Shared Function NowOn(ByVal bar As frmController, ByVal intChannel As Integer) As DataRow
+        AwayFromASongChange()
+        Return bar.connObj.ParseXMLData(bar.connObj.DetermineChannelData("all"), True).Select("XM = " & intChannel)(0)
+    End Function
 
     Private Shared Function OpenConfiguration(ByVal bar As frmController) As frmConfiguration
         bar.btnConfig.PerformClick()
