@@ -103,7 +103,7 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
         End Property
 
         ' The report's lines: the selected records, one field after another.
-        Public Function ReportRows() As List(Of String())
+        Private Function ReportRows() As List(Of String())
             Dim dt As New DataTable
             Dim tables As New List(Of String) From {RecordTable}
             For Each link As String() In Links
