@@ -158,7 +158,6 @@ Public Class SmartBarTests
             Assert.True(WaitFor(Function() bar.loginObj.LoggingEnabled))
 
             Dim playing As DataRow = NowOn(bar, 46)
-            bar.RefreshPlayback(bar.channelObj.ChannelID)
             Assert.True(WaitFor(Function() New objPlaylist(USER, "", bar.playlistObj.ArchiveID).PlaylistItems.Tables(0).Rows.Count = 1))
             Dim item As DataRow = New objPlaylist(USER, "", bar.playlistObj.ArchiveID).PlaylistItems.Tables(0).Rows(0)
             Assert.Equal(playing("Artist") & " - " & playing("Song"), item("Artist") & " - " & item("Song"))
@@ -188,9 +187,13 @@ Public Class SmartBarTests
         Return bar
     End Function
 
-    ' What the channel plays now, and for a while yet.
+    ' What the channel plays now, and for a while yet; the bar refreshes its own list, as it does
+    ' every 30 seconds, so that its alerts and logging see the same songs.
     Private Shared Function NowOn(ByVal bar As frmController, ByVal intChannel As Integer) As DataRow
         AwayFromASongChange()
+        WaitFor(Function() Not bar.BackgroundWorker1.IsBusy)
+        bar.blnInducePlayback = False
+        bar.RefreshPlayback(bar.channelObj.ChannelID)
         Return bar.connObj.ParseXMLData(bar.connObj.DetermineChannelData("all"), True).Select("XM = " & intChannel)(0)
     End Function
 
