@@ -111,18 +111,18 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
             Next
             For Each strTable As String In tables
                 For Each col As DataColumn In dsSource.Tables(strTable).Columns
-                    dt.Columns.Add(strTable & "." & col.ColumnName, col.DataType)
+                    dt.Columns.Add(Field(col), col.DataType)
                 Next
             Next
             For Each record As DataRow In dsSource.Tables(RecordTable).Rows
                 Dim row As DataRow = dt.NewRow()
-                CopyInto(row, RecordTable, record)
+                CopyInto(row, record)
                 For Each link As String() In Links
                     Dim target As String() = link(1).Split("."c)
                     Dim key As Object = row(link(0))
                     For Each candidate As DataRow In dsSource.Tables(target(0)).Rows
                         If Not IsDBNull(key) AndAlso candidate(target(1)).ToString() = key.ToString() Then
-                            CopyInto(row, target(0), candidate)
+                            CopyInto(row, candidate)
                             Exit For
                         End If
                     Next
@@ -140,9 +140,9 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
             Return result
         End Function
 
-        Private Shared Sub CopyInto(ByVal row As DataRow, ByVal strTable As String, ByVal source As DataRow)
+        Private Shared Sub CopyInto(ByVal row As DataRow, ByVal source As DataRow)
             For Each col As DataColumn In source.Table.Columns
-                row(strTable & "." & col.ColumnName) = source(col)
+                row(Field(col)) = source(col)
             Next
         End Sub
 

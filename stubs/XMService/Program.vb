@@ -156,7 +156,7 @@ Module Program
     End Function
 
     ' What each channel plays at that moment: it moves through its own songs, three minutes each.
-    Public Function NowPlaying(ByVal dtNow As Date) As String
+    Private Function NowPlaying(ByVal dtNow As Date) As String
         Dim songs As List(Of String()) = Records("songs.txt")
         Dim lngSlot As Long = CLng(Math.Floor((dtNow - New Date(2000, 1, 1)).TotalMinutes / 3))
         Dim playing As New List(Of String)
