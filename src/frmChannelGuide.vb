@@ -93,6 +93,7 @@ Public Class frmChannelGuide
         Dim c As New System.Windows.Forms.DataGridViewCellStyle
         With c
             .BackColor = Color.FromArgb(254, 213, 214)
+            .ForeColor = SystemColors.ControlText
             .Font = New Font("Letter Gothic MT", 8)
             .Alignment = DataGridViewContentAlignment.MiddleLeft
             .SelectionBackColor = Color.FromArgb(50, 45, 45)

@@ -90,6 +90,7 @@ Public Class frmConfiguration
 
             If .DisplaySongPopup = True Then
                 chkSongPopup.Checked = True
+                cboDuration.Text = .SongPopupDuration.ToString
             Else
                 chkSongPopup.Checked = False
             End If
@@ -266,9 +267,8 @@ Public Class frmConfiguration
         If chkSongPopup.Checked = True Then
             lblDuration.Visible = True
             cboDuration.Visible = True
-            ' Checking the box always resets the duration to index 2 ("3" seconds).
-            ' LoadConfigSettings checks this box from the stored setting, so the combo shows 3
-            ' rather than a saved duration.
+            ' Checking the box resets the duration to index 2 ("3" seconds); LoadConfigSettings
+            ' puts the saved duration back after it.
             cboDuration.SelectedIndex = 2
         Else
             lblDuration.Visible = False

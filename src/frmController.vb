@@ -28,6 +28,7 @@ Public Class frmController
     Private prevLogSong As String
     Dim blnIsLoaded As Boolean
     Private blnAwakenOn As Boolean
+    Private dtAwakenChecked As Date
 
     Private strFANSong As String
 
@@ -121,6 +122,9 @@ Public Class frmController
             tmrCheckForUpdates.Interval = 60000
             tmrCheckForUpdates.Enabled = True
         End If
+
+        ' Once the bar is up, Minimize On Start sends it to the tray as the Hide button does
+        If loginObj.MinimizeOnStart Then BeginInvoke(New MethodInvoker(Sub() btnHide_Click(btnHide, EventArgs.Empty)))
     End Sub
 
     Private Sub frmController_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
@@ -174,9 +178,9 @@ Public Class frmController
         If e.Alt And e.KeyCode = Keys.V Then MessageBox.Show("QuanoFen Version No.: " & My.Application.Info.Version.ToString, "QuanoFen Version Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
-    Private Sub frmController_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
-        'Smart Bar & Menu interactions for minimied mode
-        If Me.WindowState = FormWindowState.Minimized Then
+    Private Sub frmController_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged, Me.VisibleChanged
+        'Smart Bar & Menu interactions for minimized mode; a hidden bar counts as minimized
+        If Me.WindowState = FormWindowState.Minimized OrElse Not Visible Then
             Me.Hide()
             cMenuSysTraySubA.Visible = True
         Else
@@ -383,7 +387,7 @@ Public Class frmController
     End Sub
 
     Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelp.Click
-        Help.ShowHelp(Me, "QuanoFen_Help.chm", HelpNavigator.TableOfContents)
+        Help.ShowHelp(Me, "QuanoFen_Help.chm")
     End Sub
 
     Private Sub btnHide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHide.Click
@@ -400,7 +404,7 @@ Public Class frmController
 
     Private Sub NotifyIcon2_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NotifyIcon2.DoubleClick
         If Not blnAwakenOn Then
-            If WindowState = FormWindowState.Minimized Then
+            If WindowState = FormWindowState.Minimized OrElse Not Visible Then
                 Me.Show()
                 WindowState = FormWindowState.Normal
             Else
@@ -416,7 +420,11 @@ Public Class frmController
 
 #Region " Timer Events "
     Private Sub tmrAwaken_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrAwaken.Tick
-        If Format(Now, "HH:mm:ss") = Format(loginObj.AlarmTime, "HH:mm:ss") Then
+        ' Fires once the clock has passed the alarm second since the previous tick (or since Awaken began)
+        Dim dtAlarm As Date = dtAwakenChecked.Date + New TimeSpan(loginObj.AlarmTime.Hour, loginObj.AlarmTime.Minute, loginObj.AlarmTime.Second)
+        If dtAlarm <= dtAwakenChecked Then dtAlarm = dtAlarm.AddDays(1)
+        dtAwakenChecked = Now
+        If dtAlarm <= dtAwakenChecked Then
             'The following code was added to prevent the alarm initiated channel from being grayed-out from the WhatsOn Display
             intLastChannel = channelObj.ChannelID
             DisableAlarm(loginObj.AlarmChannel)
@@ -598,7 +606,7 @@ Public Class frmController
 
     Private Sub DisplayPopup()
         ' Handles initiating the popup display dialog
-        If WindowState = FormWindowState.Minimized Then
+        If WindowState = FormWindowState.Minimized OrElse Not Visible Then
             If prevArtist.Trim <> selectionObj.ArtistName.Trim Or prevSong <> selectionObj.SongTitle.Trim Then
                 Dim tmpPopup As New frmPopupSelection
                 tmpPopup.caller = ""
@@ -639,7 +647,7 @@ Public Class frmController
                         Replace(tmplist.Tables(0).Rows(i).Item("Variation_A").ToString.ToUpper.Trim, """", "'") = cArtist Or Replace(tmplist.Tables(0).Rows(i).Item("Variation_B").ToString.ToUpper.Trim, """", "'") = cArtist Or _
                         InStr(cArtist, Replace(tmplist.Tables(0).Rows(i).Item("Artist").ToString.ToUpper.Trim, """", "'")) > 0) Then
 
-                        If selectionObj.ArtistName = cArtist And selectionObj.SongTitle = cSong Then
+                        If selectionObj.ArtistName.ToUpper = cArtist And selectionObj.SongTitle.ToUpper = cSong Then
                             Exit For            ' Modified - if the song that is playing is also being viewed in the smart bar
                         Else
                             tmpPopupDialog.caller = "Featured"
@@ -692,7 +700,7 @@ Public Class frmController
                             CInt(notify_list.Tables(0).Rows(i).Item("Notified").ToString.ToUpper.Trim) = 0 Then
                         'This alert has NOT yet been seen
 
-                        If selectionObj.ArtistName = cArtist And selectionObj.SongTitle = cSong Then
+                        If selectionObj.ArtistName.ToUpper = cArtist And selectionObj.SongTitle.ToUpper = cSong Then
                             Exit For        ' Modified - if the song that is playing is also being viewed in the smart bar
                         Else
                             tmpPopupDialog.caller = "Notify"
@@ -1039,6 +1047,7 @@ Public Class frmController
 
         'Initialize Timer event
         tmrAwaken.Interval = 1000   ' 1 second intervals
+        dtAwakenChecked = Now
         tmrAwaken.Enabled = True
 
         blnAwakenOn = True      'Set indicator
@@ -1055,6 +1064,7 @@ Public Class frmController
 
         connObj.RefreshConnection()
         blnInducePlayback = True
+        If intCh = channelObj.ChannelID Then intLastChannel = 0 ' The player was stopped: play the same channel again
         RefreshPlayback(intCh)
         Me.Show()           'Show form after initialization
         WindowState = FormWindowState.Normal
@@ -1309,7 +1319,7 @@ Public Class frmController
     End Sub
 
     Private Sub cMenuSysTraySubA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cMenuSysTraySubA.Click
-        If WindowState = FormWindowState.Minimized Then
+        If WindowState = FormWindowState.Minimized OrElse Not Visible Then
             Me.Show()
             WindowState = FormWindowState.Normal
         End If

@@ -64,8 +64,8 @@ Public Class frmLogin
                         ' Show the form
                         Me.Show()
 
-                        'Initiate login process
-                        LoginProcess(True)
+                        'Initiate login process once the form is up, so that its Hide holds
+                        BeginInvoke(New MethodInvoker(Sub() LoginProcess(True)))
 
                         ' Returning here skips the centering and the default-login query below, so
                         ' the form keeps its designer size and CenterScreen position.

@@ -147,7 +147,7 @@ Public Class frmManageFeatured
         With Me
 
             'Ensure proper characters and length for inputs:
-            strArtist = Replace(txtArtist.Text.Trim, "'", """")
+            strArtist = txtArtist.Text.Trim.Replace("'", """")
             ' A blank variation is sent as a single space rather than an empty string.
             strVariation1 = IIf(txtVariation1.Text.Trim.Length > 0, Replace(txtVariation1.Text.Trim, "'", """"), " ").ToString
             strVariation2 = IIf(txtVariation2.Text.Trim.Length > 0, Replace(txtVariation2.Text.Trim, "'", """"), " ").ToString

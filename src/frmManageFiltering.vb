@@ -72,6 +72,7 @@ Public Class frmManageFiltering
 
         With cellStyle
             .BackColor = Color.FromArgb(254, 213, 214)
+            .ForeColor = SystemColors.ControlText
             .Font = New Font("Letter Gothic MT", 8)
             .Alignment = DataGridViewContentAlignment.MiddleLeft
             .SelectionBackColor = Color.FromArgb(50, 45, 45)
@@ -125,6 +126,7 @@ Public Class frmManageFiltering
 
         Me.Cursor = Cursors.WaitCursor
 
+        gridFiltered.DataSource = Nothing   ' Unbound first, so that the grid rebuilds its rows and columns for the new table
         bindSource.DataSource = dtFilter
         gridFiltered.DataSource = bindSource
         Call ConfigureGridDisplay()

@@ -62,6 +62,7 @@ Public Class frmManageMemory
         'Assign the new styles
         With myDGVPropsCellTag
             .BackColor = Color.FromArgb(254, 213, 214)
+            .ForeColor = SystemColors.ControlText
             .Font = New Font("Letter Gothic MT", 8)
             .Alignment = Windows.Forms.DataGridViewContentAlignment.MiddleLeft
             .SelectionBackColor = Color.FromArgb(50, 45, 45)

@@ -63,6 +63,7 @@ Public Class frmManageNotifyMe
         'Configure gridStyle information.
         With myGridStyle
             .BackColor = Color.FromArgb(254, 213, 214)
+            .ForeColor = SystemColors.ControlText
             .Font = New Font("Letter Gothic MT", 8)
             .Alignment = DataGridViewContentAlignment.MiddleLeft
             .SelectionBackColor = Color.FromArgb(50, 45, 45)

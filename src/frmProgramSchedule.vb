@@ -87,6 +87,7 @@ Public Class frmProgramSchedule
 
         With styleGrid
             .BackColor = Color.FromArgb(254, 213, 214)
+            .ForeColor = SystemColors.ControlText
             .Font = New Font("Letter Gothic MT", 8)
             .Alignment = DataGridViewContentAlignment.MiddleLeft
             .SelectionBackColor = Color.FromArgb(50, 45, 45)

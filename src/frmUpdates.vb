@@ -11,7 +11,11 @@ Public Class frmUpdates
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         ' Also returns DialogResult.OK to the caller.
-        System.Diagnostics.Process.Start("http://www.product-site.example")
+        Try
+            System.Diagnostics.Process.Start("http://www.product-site.example")
+        Catch ex As Exception
+            MessageBox.Show("There was a problem opening the QuanoFen web site. " & ex.Message, "QuanoFen Update Notification", MessageBoxButtons.OK)
+        End Try
         Me.Close()
     End Sub
 

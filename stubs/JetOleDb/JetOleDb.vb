@@ -14,10 +14,13 @@ Public Class OleDbConnection
     Friend ReadOnly Connection As SqliteConnection
     Private ReadOnly strFile As String
 
-    ' Data Source names the file; backslashes become "/" and a drive letter stays part of a
-    ' relative path, as Mono maps paths under MONO_IOMAP=all. The password part is ignored.
+    ' Data Source names the file: the file of that very name where System.IO finds one (under Mono
+    ' "C:\Program Files\XModule\XModuleDB.mdb" is one file of that name in the working folder),
+    ' else the name with its backslashes as "/", as Mono maps it when a file is opened under
+    ' MONO_IOMAP=all. The password part is ignored.
     Public Sub New(ByVal connectionString As String)
-        strFile = Regex.Match(connectionString, "Data Source=([^;]*)", RegexOptions.IgnoreCase).Groups(1).Value.Trim.Replace("\"c, "/"c)
+        strFile = Regex.Match(connectionString, "Data Source=([^;]*)", RegexOptions.IgnoreCase).Groups(1).Value.Trim
+        If Not File.Exists(strFile) Then strFile = strFile.Replace("\"c, "/"c)
         Connection = New SqliteConnection("Data Source=" & strFile & ";FailIfMissing=True")
     End Sub
 

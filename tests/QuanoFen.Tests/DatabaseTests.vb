@@ -177,8 +177,8 @@ Public Class DatabaseTests
     <Fact>
     Public Sub ThePreviousVersionsMemoryAndNotifyMeItemsOfThisUserAreImported()
         FreshDatabaseWithChannels()
-        Dim strOld As String = "C:/Program Files/XModule/XModuleDB.mdb"
-        Directory.CreateDirectory(Path.GetDirectoryName(strOld))
+        ' Under Mono the program's C:\Program Files\XModule\XModuleDB.mdb is one file of that name
+        Dim strOld As String = "C:\Program Files\XModule\XModuleDB.mdb"
         File.Delete(strOld)
         Using conn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & strOld)
             conn.Open()

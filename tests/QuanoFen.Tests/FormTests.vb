@@ -11,6 +11,15 @@ Public Class FormTests
     End Sub
 
     <Fact>
+    Public Sub TheUpdateDialogsOKClosesItWithoutEndingTheProgram()
+        Using frm As New frmUpdates With {.strDetails = "Version 2.0"}
+            frm.Show()
+            Dialogs(Sub() Click(frm, "btnOK"))
+            Assert.False(frm.Visible)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ASongPopupShowsTheSelectionAndClosesByItself()
         Using frm As New frmPopupSelection With {.caller = "", .strA = "Chic", .strS = "Le Freak", .strCh = "XM 7: The 70S", .intDuration = 1}
             Dim watch As Stopwatch = Stopwatch.StartNew()

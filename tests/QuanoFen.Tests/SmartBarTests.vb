@@ -135,10 +135,19 @@ Public Class SmartBarTests
             Assert.Equal("QuanoFen (Awaken Mode Enabled)", bar.NotifyIcon2.Text)
             Assert.False(WaitFor(Function() bar.wmPlayer.status = "Playing", 4))
 
-            bar.loginObj.AlarmTime = Now.AddSeconds(2)
+            ' No tick lands in the alarm second: the next one fires it
+            bar.loginObj.AlarmTime = Now.AddSeconds(1)
+            Threading.Thread.Sleep(2500)
             Assert.True(WaitFor(Function() bar.wmPlayer.status = "Playing"))
             Assert.Equal(46, bar.channelObj.ChannelID)
             Assert.EndsWith("/stream/ch46-high.asx", bar.wmPlayer.URL)
+
+            ' An alarm on the channel that was playing plays it again
+            bar.loginObj.AlarmTime = Now.AddSeconds(2)
+            bar.btnAwaken.PerformClick()
+            Assert.Equal("Stopped", bar.wmPlayer.status)
+            Assert.True(WaitFor(Function() bar.wmPlayer.status = "Playing"))
+            Assert.Equal(46, bar.channelObj.ChannelID)
         Finally
             CloseForms()
         End Try
@@ -167,16 +176,135 @@ Public Class SmartBarTests
     End Sub
 
     <Fact>
-    Public Sub BypassLoginLogsInWithTheSavedDefaultLogin()
+    Public Sub BypassLoginLogsInWithTheSavedDefaultLoginAndLeavesNoLoginWindow()
         FreshDatabase()
         Dim saved As New objLogin(USER, PASSWORD, 1)
-        Using program As Process = Process.Start(New ProcessStartInfo("mono", "QuanoFen.exe /bypasslogin") With {.UseShellExecute = False, .WorkingDirectory = Application.StartupPath})
-            Try
-                Assert.True(WaitFor(Function() New objDatabaseAccess().RetrieveRecords("SELECT Channel_ID FROM xmodChannels WHERE Channel_ID = 7")?.Tables(0).Rows.Count = 1, 60))
-            Finally
-                program.Kill()
-            End Try
-        End Using
+        Dim commandLine = GetType(ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        commandLine.SetValue(Global.QuanoFen.My.MyProject.Application, New ObjectModel.ReadOnlyCollection(Of String)({"/bypasslogin"}))
+        Try
+            Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+            Dim frm As New frmLogin
+            frm.Show()
+            Assert.True(WaitFor(Function() Application.OpenForms.OfType(Of frmController).Any()))
+            Assert.True(WaitFor(Function() Application.OpenForms.OfType(Of frmController).Single().wmPlayer.status = "Playing"))
+            Assert.False(frm.Visible)
+        Finally
+            commandLine.SetValue(Global.QuanoFen.My.MyProject.Application, Nothing)
+            CloseForms()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SongPopupAndMinimizeOnStartSavedInTheConfigurationHoldAfterANewLogin()
+        Try
+            FreshDatabase()
+            Dim cfg As frmConfiguration = OpenConfiguration(LogIn(USER, PASSWORD))
+            cfg.chkSongPopup.Checked = True
+            cfg.cboDuration.Text = "5"
+            cfg.chkMinimizeOnStart.Checked = True
+            Assert.Equal({"User Configuration Notification"}, Dialogs(Sub() cfg.btnSave.PerformClick()))
+            CloseForms()
+
+            Dim bar As frmController = LogIn(USER, PASSWORD)
+            Dialogs(Sub() Assert.True(WaitFor(Function() Not bar.Visible AndAlso bar.cMenuSysTraySubA.Available)))
+            bar.cMenuSysTraySubA.PerformClick()
+            Assert.True(bar.Visible)
+            Assert.Empty(Dialogs(Sub() cfg = OpenConfiguration(bar)))
+            Assert.Equal("5", cfg.cboDuration.Text)
+        Finally
+            CloseForms()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AHiddenBarShowsTheSongPopupAndComesBackFromTheTray()
+        Try
+            Dim bar As frmController = PlayingBar()
+            bar.loginObj.DisplaySongPopup = True
+            bar.btnHide.PerformClick()
+            Assert.False(bar.Visible)
+            Assert.True(bar.cMenuSysTraySubA.Available)
+
+            ' The song changes while the bar is hidden
+            bar.selectionObj.SongTitle = "An earlier song"
+            bar.blnInducePlayback = False
+            Assert.Equal({"Now Playing"}, Dialogs(Sub()
+                                                      bar.RefreshPlayback(bar.channelObj.ChannelID)
+                                                      WaitFor(Function() bar.selectionObj.SongTitle <> "An earlier song")
+                                                  End Sub))
+
+            bar.cMenuSysTraySubA.PerformClick()
+            Assert.True(bar.Visible)
+            bar.btnHide.PerformClick()
+            GetType(NotifyIcon).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar.NotifyIcon2, {EventArgs.Empty})
+            Assert.True(bar.Visible)
+            Assert.False(bar.cMenuSysTraySubA.Available)
+        Finally
+            CloseForms()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheSongOnTheBarGivesNoAlertAndAnEmptyFeaturedArtistIsRefused()
+        Try
+            Dim bar As frmController = PlayingBar()
+            NowOn(bar, 7)
+            Assert.Equal(0, bar.selectionObj.AddSelection(USER, "NOTIFY_ME", bar.selectionObj.ArtistName, bar.selectionObj.SongTitle))
+            Assert.Equal(0, bar.selectionObj.AddSelection(USER, "FEATURED_ARTIST", bar.selectionObj.ArtistName))
+            bar.loginObj.FeaturedArtistEnabled = True
+            bar.loginObj.RefreshLists()
+            Assert.Empty(Dialogs(Sub() WaitFor(Function() False, 8)))
+
+            bar.btnFeatured.PerformClick()
+            Dim frm As frmManageFeatured = Application.OpenForms.OfType(Of frmManageFeatured).Single()
+            frm.btnAdd.PerformClick()
+            Assert.Equal({"Invalid Artist Name"}, Dialogs(Sub() frm.btnSave.PerformClick()))
+        Finally
+            CloseForms()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheFilteringWindowSurvivesItsListEmptiedAndSwitchedToDefault()
+        Try
+            FreshDatabase()
+            Dim bar As frmController = LogIn(USER, PASSWORD)
+            Assert.Equal(0, New objChannel().AddToBlockedChannelsList(46, USER))
+            bar.loginObj.RefreshLists()
+            bar.btnBlocked.PerformClick()
+            Dim frm As frmManageFiltering = Application.OpenForms.OfType(Of frmManageFiltering).Single()
+            Assert.Equal(1, frm.gridFiltered.Rows.Count)
+
+            Dialogs(Sub() frm.btnRemove.PerformClick())
+            Assert.Equal(0, frm.gridFiltered.Rows.Count)
+            Dialogs(Sub() frm.btnChangeType.PerformClick())
+            frm.cboFilterType.SelectedIndex = 1
+            Application.DoEvents()
+            Assert.Equal(bar.loginObj.ExplicitChannelsList.Tables(0).Rows.Count, frm.gridFiltered.Rows.Count)
+        Finally
+            CloseForms()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheHelpButtonHandsTheHelpFileToTheViewer()
+        Dim strViewer As String = Path.Combine(Path.GetTempPath(), "quanofen-help-viewer")
+        Dim strSeen As String = strViewer & ".txt"
+        File.Delete(strSeen)
+        File.WriteAllText(strViewer, "#!/bin/sh" & vbLf & "echo ""$PWD/$1"" > " & strSeen & vbLf)
+        Process.Start("chmod", "+x " & strViewer).WaitForExit()
+        Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", strViewer)
+        Try
+            FreshDatabase()
+            LogIn(USER, PASSWORD).btnHelp.PerformClick()
+            Assert.True(WaitFor(Function() File.Exists(strSeen) AndAlso File.ReadAllText(strSeen).Trim <> ""))
+            Dim strFile As String = File.ReadAllText(strSeen).Trim
+            Assert.Equal("QuanoFen_Help.chm", Path.GetFileName(strFile))
+            Assert.True(File.Exists(strFile))
+        Finally
+            Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", Nothing)
+            CloseForms()
+        End Try
     End Sub
 
     ' A new user on a fresh database, logged in and playing.
