@@ -236,6 +236,7 @@ Public Class SmartBarTests
             bar.cMenuSysTraySubA.PerformClick()
             Assert.True(bar.Visible)
             bar.btnHide.PerformClick()
+            Assert.False(bar.Visible)
             GetType(NotifyIcon).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar.NotifyIcon2, {EventArgs.Empty})
             Assert.True(bar.Visible)
             Assert.False(bar.cMenuSysTraySubA.Available)
