@@ -207,6 +207,7 @@ Public Class frmChannelGuide
         Me.intNewHeight = Me.intTrueHeight
         Me.tmrFadeOut.Interval = 1
         Me.tmrFadeOut.Enabled = True
+        Me.tmrFadeIn.Enabled = False ' a fade-in still running would undo the fade-out
 
     End Sub
     Private Sub tmrFadeIn_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrFadeIn.Tick
@@ -248,7 +249,7 @@ Public Class frmChannelGuide
         End If
 
         ' Check the channel explicit state and format
-        Dim strState As Integer = CInt(Me.gridChannels(5, e.RowIndex).Value.ToString)
+        Dim strState As Integer = CInt(Val(Me.gridChannels(5, e.RowIndex).Value.ToString))
         ' This runs for every cell, so a value of 1 shades the whole row in the form's own
         ' background colour.
         If strState = 1 Then
@@ -288,7 +289,7 @@ Public Class frmChannelGuide
         If strDesc Is Nothing Then
             strDesc = ""
         End If
-        If strExpl Is Nothing Then
+        If strExpl = "" Then
             strExpl = "0"
         End If
 

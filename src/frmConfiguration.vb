@@ -291,6 +291,7 @@ Public Class frmConfiguration
         intNewHeight = intTrueHeight
         tmrFadeOut.Interval = 1
         tmrFadeOut.Enabled = True
+        tmrFadeIn.Enabled = False ' a fade-in still running would undo the fade-out
     End Sub
 
     Private Sub pctInfo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pctInfo.Click

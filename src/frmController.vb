@@ -165,6 +165,11 @@ Public Class frmController
         If e.Control And e.Alt And e.Shift And e.KeyCode = Keys.R Then
             blnResponse = MessageBox.Show("This command will disable password protection for Channel filtering." & ControlChars.CrLf & "Do you wish to proceed?", "Channel Filtering Hard Disable", MessageBoxButtons.OKCancel, MessageBoxIcon.Information)
             If blnResponse = DialogResult.OK Then
+                ' Only the account holder may: the password is checked by the service in a session of its own
+                If New objSession().EstablishURIConnection(loginObj.LoginID, frmInputbox.InputBox("Enter the password of this account:", "Channel Filtering Hard Disable", "")) <> "YES" Then
+                    MessageBox.Show("Invalid password entered - Access denied.", "Invalid Filtering Access Code", MessageBoxButtons.OK)
+                    Exit Sub
+                End If
                 loginObj.ChannelFilteringLocked = False
                 loginObj.FilteringAccessCode = ""
                 MessageBox.Show("Done. Thanks for using XModule!", "Channel Filtering Hard Disable", MessageBoxButtons.OK, MessageBoxIcon.None)
@@ -558,7 +563,7 @@ Public Class frmController
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         'Use the returned value from the other thread to initiate the playback
-        InitiatePlayback(e.Result)
+        If e.Error Is Nothing Then InitiatePlayback(e.Result) ' a failed retrieval waits for the next refresh
     End Sub
 
     Private Function RetrieveRefreshedInfo() As DataTable
@@ -793,10 +798,14 @@ Public Class frmController
         If prevSong Is Nothing Then prevSong = ""
         strPrevInfo = "Now Playing:  " & selectionObj.ArtistName & " - " & selectionObj.SongTitle
 
-        'Change Selection information & then playback
-        selectionObj.ArtistName = dtWhatsOn.Rows(i).Item("Artist").ToString
-        selectionObj.SongTitle = dtWhatsOn.Rows(i).Item("Song").ToString
-        selectionObj.AlbumTitle = dtWhatsOn.Rows(i).Item("Album").ToString
+        'Change Selection information & then playback (none known for a channel missing from the table)
+        If i < dtWhatsOn.Rows.Count Then
+            selectionObj.ArtistName = dtWhatsOn.Rows(i).Item("Artist").ToString
+            selectionObj.SongTitle = dtWhatsOn.Rows(i).Item("Song").ToString
+            selectionObj.AlbumTitle = dtWhatsOn.Rows(i).Item("Album").ToString
+        Else
+            selectionObj.ArtistName = "" : selectionObj.SongTitle = "" : selectionObj.AlbumTitle = ""
+        End If
 
         If blnInducePlayback Then
             ' If playback is to be performed reset the channel source for the player

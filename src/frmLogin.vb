@@ -168,7 +168,7 @@ Public Class frmLogin
             txtUserID.Focus()
 
             'Return the last cursor to normal
-            Cursor.Current = Cursors.Default
+            Me.Cursor = Cursors.Default
 
         Else       ' Entered a login
 
@@ -181,7 +181,7 @@ Public Class frmLogin
                 txtPassword.Focus()
 
                 'Return the last cursor to normal
-                Cursor.Current = Cursors.Default
+                Me.Cursor = Cursors.Default
 
             Else
 

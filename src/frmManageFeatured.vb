@@ -312,6 +312,7 @@ Public Class frmManageFeatured
         intNewHeight = intTrueHeight
         tmrFadeOut.Interval = 1
         tmrFadeOut.Enabled = True
+        tmrFadeIn.Enabled = False ' a fade-in still running would undo the fade-out
     End Sub
 
     Private Sub tmrFadeIn_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrFadeIn.Tick

@@ -312,6 +312,7 @@ Public Class frmManageFiltering
                 If Not blnFormLoad Then blnSaveList = True
             Case 2
                 dtFilter = loginObj.ExplicitChannelsList.Tables(0)
+                If blnFormLoad Then dtFilter = loginObj.BlockedChannelsList.Tables(0) ' saved: the defaults and the channels added to them
                 cboCategory.Enabled = True
                 cboChannel.Enabled = True
                 btnAdd.Enabled = True : btnAdd.BackColor = Color.FromArgb(113, 0, 0)
@@ -587,6 +588,7 @@ Public Class frmManageFiltering
 
         tmrFadeOut.Interval = 1
         tmrFadeOut.Enabled = True
+        tmrFadeIn.Enabled = False ' a fade-in still running would undo the fade-out
     End Sub
 
     ''' <summary>

@@ -229,7 +229,7 @@ Public Class frmManageMemory
             .Show()
         End With
         Me.Cursor = Cursors.Default
-        If Not frmReportViewer Is Nothing Then : frmReportViewer.Dispose() : End If
+        If Not frmReportViewer Is Nothing AndAlso Not frmReportViewer.Visible Then : frmReportViewer.Dispose() : End If ' left open when the PDF could not be opened
     End Sub
 
 #Region "Control Event Code"
@@ -239,6 +239,7 @@ Public Class frmManageMemory
         intNewHeight = intTrueHeight
         tmrFadeOut.Interval = 1
         tmrFadeOut.Enabled = True
+        tmrFadeIn.Enabled = False ' a fade-in still running would undo the fade-out
     End Sub
 
 #End Region
@@ -281,7 +282,7 @@ Public Class frmManageMemory
     ''' </summary>
     Private Sub gridMemory_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles gridMemory.CellFormatting
         If Not e.Value Is Nothing Then
-            Dim strValue As String = CType(e.Value, String)
+            Dim strValue As String = e.Value.ToString
             strValue = Replace(strValue, """", "'")
             ' Replace returns Nothing for an empty string, and VB compares Nothing as equal to "",
             ' so both cases become a space.

@@ -262,6 +262,7 @@ Public Class frmManageNotifyMe
         'Begin fading.
         tmrFadeOut.Interval = 1
         tmrFadeOut.Enabled = True
+        tmrFadeIn.Enabled = False ' a fade-in still running would undo the fade-out
     End Sub
     Private Sub tmrFadeIn_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrFadeIn.Tick
         'Incrementally rease the height of the window by 5 until full.
@@ -300,7 +301,7 @@ Public Class frmManageNotifyMe
     Private Sub gridNotifyMe_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles gridNotifyMe.CellFormatting
         If e.ColumnIndex <> 2 Then
             If Not (e.Value Is Nothing) Then
-                Dim strInfo As String = CType(e.Value, String)
+                Dim strInfo As String = e.Value.ToString
 
                 strInfo = Replace(strInfo, Chr(34), Chr(39))
 

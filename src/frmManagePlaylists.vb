@@ -166,6 +166,7 @@ Public Class frmManagePlaylists
         intNewHeight = intTrueHeight
         tmrFadeOut.Interval = 1
         tmrFadeOut.Enabled = True
+        tmrFadeIn.Enabled = False ' a fade-in still running would undo the fade-out
     End Sub
 
     Private Sub tmrFadeIn_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrFadeIn.Tick
@@ -353,11 +354,11 @@ Public Class frmManagePlaylists
         Dim strArtist As String, strSong As String, strAlbum As String
         ' Row index -1 is the column header row, which gets no tooltip.
         If e.RowIndex = -1 Then Exit Sub
-        ' Reads raw cell values from the first three columns, not the text produced by
+        ' Reads raw cell values from columns 1 to 3 (column 0 is the play time), not the text produced by
         ' CellFormatting.
-        strArtist = Replace(Me.gridItems.Item(0, e.RowIndex).Value.ToString, Chr(34), Chr(39))
-        strSong = Replace(Me.gridItems.Item(1, e.RowIndex).Value.ToString, Chr(34), Chr(39))
-        strAlbum = Replace(Me.gridItems.Item(2, e.RowIndex).Value.ToString, Chr(34), Chr(39))
+        strArtist = Replace(Me.gridItems.Item(1, e.RowIndex).Value.ToString, Chr(34), Chr(39))
+        strSong = Replace(Me.gridItems.Item(2, e.RowIndex).Value.ToString, Chr(34), Chr(39))
+        strAlbum = Replace(Me.gridItems.Item(3, e.RowIndex).Value.ToString, Chr(34), Chr(39))
         If strArtist Is Nothing Then strArtist = ""
         If strSong Is Nothing Then strSong = ""
         If strAlbum Is Nothing Then strAlbum = ""

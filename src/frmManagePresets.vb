@@ -121,8 +121,8 @@ Public Class frmManagePresets
                         End If
                     Next
                     If blnMatched Then
-                        'The current Preset position is active.
-                        pct.BackgroundImage = My.Resources.Preset_Active
+                        'The current Preset position is active, unless it is the selected one.
+                        If Me.intSelPosition.ToString <> strPosition Then pct.BackgroundImage = My.Resources.Preset_Active
                     Else
                         ' pctHide also reaches this branch because its name never matches a
                         ' position.
@@ -269,9 +269,13 @@ Public Class frmManagePresets
         ' below are overwritten.
         myParent.strPrevInfo = "Now Playing:  " & myParent.selectionObj.ArtistName & " - " & myParent.selectionObj.SongTitle
 
-        myParent.selectionObj.ArtistName = Replace(CStr(dtSource.Rows(intCounter)("Artist").ToString()), "&", "&&&")
-        myParent.selectionObj.SongTitle = Replace(CStr(dtSource.Rows(intCounter)("Song").ToString()), "&", "&&&")
-        myParent.selectionObj.AlbumTitle = Replace(CStr(dtSource.Rows(intCounter)("Album").ToString()), "&", "&&&")
+        If intCounter < dtSource.Rows.Count Then
+            myParent.selectionObj.ArtistName = Replace(CStr(dtSource.Rows(intCounter)("Artist").ToString()), "&", "&&&")
+            myParent.selectionObj.SongTitle = Replace(CStr(dtSource.Rows(intCounter)("Song").ToString()), "&", "&&&")
+            myParent.selectionObj.AlbumTitle = Replace(CStr(dtSource.Rows(intCounter)("Album").ToString()), "&", "&&&")
+        Else
+            myParent.selectionObj.ArtistName = "" : myParent.selectionObj.SongTitle = "" : myParent.selectionObj.AlbumTitle = ""
+        End If
 
         'Set the media player to the selected stream/channel.
         myParent.wmPlayer.URL = myParent.connObj.EstablishChannelConnection(myParent.channelObj.ChannelID, myParent.loginObj.ConnectionSpeed)
@@ -301,10 +305,10 @@ Public Class frmManagePresets
             If Not IsNumeric(strResponse.Trim()) Then
                 MessageBox.Show("Please enter a numeric position. Preset repositioning aborted.", "Presets Repositioning", MessageBoxButtons.OK)
             Else
-                ' CInt rounds decimals that IsNumeric accepts, using banker's rounding: "2.5"
-                ' becomes 2 and "0.5" becomes 0, which is then rejected. Input too large for
-                ' Integer, such as "99999999999", makes CInt throw OverflowException.
-                If CInt(strResponse.Trim()) <= 0 Or CInt(strResponse.Trim()) > 30 Then
+                ' Math.Round rounds decimals that IsNumeric accepts, as CInt does, using banker's
+                ' rounding: "2.5" becomes 2 and "0.5" becomes 0, which is then rejected, as is
+                ' input too large for Integer, such as "99999999999".
+                If Math.Round(CDbl(strResponse.Trim())) <= 0 Or Math.Round(CDbl(strResponse.Trim())) > 30 Then
                     MessageBox.Show("Please enter a numeric position between 1 and 30. Preset repositioning aborted.", "Presets Repositioning", MessageBoxButtons.OK)
                 Else
                     Dim objTmpChannel As New objChannel
@@ -413,6 +417,7 @@ Public Class frmManagePresets
         Me.intNewHeight = Me.intTrueHeight
         Me.tmrFadeOut.Interval = 1
         Me.tmrFadeOut.Enabled = True
+        Me.tmrFadeIn.Enabled = False ' a fade-in still running would undo the fade-out
     End Sub
     Private Sub tmrFadeIn_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrFadeIn.Tick
         Me.Height = Me.Height + 5

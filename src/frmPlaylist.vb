@@ -293,6 +293,7 @@ Public Class frmPlaylist
         Me.intNewHeight = Me.intTrueHeight
         Me.tmrFadeOut.Interval = 1
         Me.tmrFadeOut.Enabled = True
+        Me.tmrFadeIn.Enabled = False ' a fade-in still running would undo the fade-out
     End Sub
 
     Private Sub tmrFadeIn_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrFadeIn.Tick

@@ -299,6 +299,7 @@ Public Class frmProgramSchedule
         intNewHeight = intTrueHeight
         tmrFadeOut.Interval = 1
         tmrFadeOut.Enabled = True
+        tmrFadeIn.Enabled = False ' a fade-in still running would undo the fade-out
 
     End Sub
 

@@ -50,9 +50,9 @@ Public Class frmReportGenerator
         objConn.Open()
 
         Try
-            ' Keeps the text before the "@", e.g. "dj@host" gives "dj". Without an "@", InStr
-            ' returns 0 and Mid gets a length of -1, which throws.
-            strLogin = Mid(Me.strLogin, 1, InStr(Me.strLogin, "@") - 1)
+            ' Keeps the text before the "@", e.g. "dj@host" gives "dj"; a name without an "@" is
+            ' kept whole.
+            strLogin = Mid(Me.strLogin, 1, InStr(Me.strLogin & "@", "@") - 1)
             strLogin = strLogin.Trim
 
             Select Case Me.strRpt
@@ -153,6 +153,8 @@ Public Class frmReportGenerator
         Catch myEnterpriseLogonException As CrystalDecisions.ReportSource.EnterpriseLogonException
 
             MessageBox.Show(myEnterpriseLogonException.Message, "crap")
+        Finally
+            objConn.Close()
         End Try
 
     End Sub

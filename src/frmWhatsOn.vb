@@ -246,6 +246,7 @@ Public Class frmWhatsOn
         intNewHeight = intTrueHeight
         tmrFadeOut.Interval = 1
         tmrFadeOut.Enabled = True
+        tmrFadeIn.Enabled = False ' a fade-in still running would undo the fade-out
 
     End Sub
 
@@ -372,6 +373,7 @@ Public Class frmWhatsOn
                 ' that was double-clicked.
                 If CInt(gridWhatsOn(0, gridWhatsOn.SelectedRows(0).Index).Value.ToString) = iTemp Then
                     Me.Cursor = Cursors.Default
+                    myParent.tmrRefreshSongInfo.Enabled = True
                     MessageBox.Show("Sorry - This channel has been blocked from playback." & vbCrLf & _
                                     "Refer to the Channel Filtering window to manage blocked channels.", _
                                     "Blocked Channel Notification", _

@@ -40,6 +40,7 @@ Public Class objDatabaseAccess
         Try
             objOLEDBConn.Open()                         'Open the DB connection
             strState = "OPEN"                           'Change in status
+            strCurrentDB = Application.StartupPath & "\XMSB_User.mdb"
         Catch ex As Exception
             strErrorMsg = "Error X0001 - There was a problem opening the database connection:" & _
                           vbNewLine & ex.Message
@@ -51,14 +52,14 @@ Public Class objDatabaseAccess
     End Sub
 
     ''' <summary>
-    ''' Needs strState set by an earlier successful open, because Trim fails while it is still
-    ''' Nothing. The connection object is disposed even when it was not open.
+    ''' Closes only after a successful open; before any, strState is Nothing, which Trim reads as
+    ''' "". The connection object is disposed even when it was not open.
     ''' </summary>
     Public Sub CloseDatabase()
         'Attempts to close the database connection in an orderly fashion and releases the connection
         'object from memory, passes error message to strErrorMsg if something goes wrong, or null to
         'clear out a previously encountered error
-        If CurrentState.Trim.ToUpper = "OPEN" Then      'Only close it if it is actually open
+        If Trim(CurrentState).ToUpper = "OPEN" Then      'Only close it if it is actually open
 
             Try
                 If objOLEDBConn IsNot Nothing Then objOLEDBConn.Close()                ' Close the objectconnection

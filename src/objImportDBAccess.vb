@@ -35,6 +35,7 @@ Public Class objImportDBAccess
         Try
             objOLEDBConn.Open()                         'Open the DB connection
             strState = "OPEN"                           'Change in status
+            strCurrentDB = "C:\Program Files\XModule\XModuleDB.mdb"
         Catch ex As Exception
             strErrorMsg = "Error X0001 - There was a problem opening the database connection:" & _
                           vbNewLine & ex.Message
@@ -46,13 +47,13 @@ Public Class objImportDBAccess
 
     ''' <summary>
     ''' The Dispose call has no null check, so this must follow an OpenDatabase call. While strState
-    ''' is still Nothing, the Trim call fails first.
+    ''' is still Nothing (no open has succeeded), Trim reads it as "" and nothing is closed.
     ''' </summary>
     Public Sub CloseDatabase()
         'Attempts to close the database connection in an orderly fashion and releases the connection
         'object from memory, passes error message to strErrorMsg if something goes wrong, or null to
         'clear out a previously encountered error
-        If CurrentState.Trim.ToUpper = "OPEN" Then      'Only close it if it is actually open
+        If Trim(CurrentState).ToUpper = "OPEN" Then      'Only close it if it is actually open
             Try
                 objOLEDBConn.Close()                    'Close the objectconnection
                 strState = "CLOSED"                     'change in status

@@ -211,9 +211,9 @@ Public Class objLogin
             intNotifyMeEnabled = 1
             intChannelFiltering = 0
             intFilteringLocked = 0
-            dtAlarm = Format(Now.AddHours(1), "MM/dd/yyyy 00:00:00")
+            dtAlarm = Format(Now.AddDays(1), "MM/dd/yyyy 00:00:00")
             strAlarmCategory = "Decades"
-            intAlarmChannel = 0
+            intAlarmChannel = 7
 
             strAccessCode = ""
         End If
@@ -381,7 +381,7 @@ Public Class objLogin
     Private Sub RetrievePresetsList()
         Dim DBAccess As New objDatabaseAccess()
 
-        strSQL = "SELECT a.Channel_ID, a.Preset_Position, b.Channel_Name, b.Channel_Description, c.Category_Name " & _
+        strSQL = "SELECT a.Channel_ID, a.Preset_Position, d.Channel_Name, d.Channel_Description, d.Category_Name " & _
                     "   FROM xmodUserPresets a" & _
                     "    INNER JOIN (SELECT b.*, c.* " & _
                     "                  FROM xmodChannels b " & _
@@ -451,11 +451,11 @@ Public Class objLogin
                     "        d.Category_Name As Genre, d.Channel_Description," & _
                     "        d.XL_Channel" & _
                     " FROM xmodBlockedChannels a" & _
-                    " INNER JOIN (SELECT b.*, c.*" & _
+                    " INNER JOIN (SELECT b.*, c.Category_Name" & _
                     "                   FROM xmodChannels b" & _
                     "                  INNER JOIN xmodCategories c ON (b.Category_ID=c.Category_ID)) d" & _
                     "                       ON (a.Channel_ID = d.Channel_ID)" & _
-                    " WHERE UCase(a.Login_ID)='" & Replace(strLogin.ToUpper(), "'", "''") & "' ORDER BY c.Category_ID, a.Channel_ID"
+                    " WHERE UCase(a.Login_ID)='" & Replace(strLogin.ToUpper(), "'", "''") & "' ORDER BY d.Category_ID, a.Channel_ID"
 
         DBAccess.OpenDatabase()
         dsBlockedChannelsList = DBAccess.RetrieveRecords(strSQL)
@@ -677,7 +677,7 @@ Public Class objLogin
         For i = 1 To Len(Text)
             If Asc(Mid$(Text, i, 1)) < 128 Then
                 strChar = CStr(Asc(Mid$(Text, i, 1)) + 128)
-            ElseIf Asc(Mid$(Text, i, 1)) > 128 Then
+            ElseIf Asc(Mid$(Text, i, 1)) >= 128 Then
                 strChar = CStr(Asc(Mid$(Text, i, 1)) - 128)
             End If
             Mid$(Text, i, 1) = Chr(strChar)
@@ -810,7 +810,11 @@ Public Class objLogin
 
         End If
 
-        MessageBox.Show("All Selections have been imported successfully.", "Import Notification", MessageBoxButtons.OK)
+        If strErrorMsg = "" Then
+            MessageBox.Show("All Selections have been imported successfully.", "Import Notification", MessageBoxButtons.OK)
+        Else
+            MessageBox.Show("The Selections could not be imported:" & vbNewLine & strErrorMsg, "Import Notification", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
         Select Case strType.ToUpper()
             Case "MEMORY"
                 RetrieveMemoryList()

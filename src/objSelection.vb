@@ -63,7 +63,7 @@ Public Class objSelection
             End If
         End If
 
-        dsST.Dispose()
+        If Not dsST Is Nothing Then dsST.Dispose()
         rsST = Nothing
 
         Return intS

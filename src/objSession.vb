@@ -37,15 +37,18 @@ Public Class objSession
             "&pword=" & HttpUtility.UrlEncode(loginPwd.Trim) & _
             "&submit.x=4&submit.y=11&userForward=default"
 
-        '   Set the request parameters
-        Me.objHTTPRequest = Net.HttpWebRequest.Create(strTargetURI & _
-                     "?user_id=" & HttpUtility.UrlEncode(loginEmail.Trim) & _
-                     "&pword=" & HttpUtility.UrlEncode(loginPwd.Trim))
+        '   Set the request: the post data goes in its body, not in the address
+        Me.objHTTPRequest = Net.HttpWebRequest.Create(strTargetURI)
+        Me.objHTTPRequest.Method = "POST"
+        Me.objHTTPRequest.ContentType = "application/x-www-form-urlencoded"
+        Me.bPostData = System.Text.Encoding.ASCII.GetBytes(Me.strPostData)
 
-        '   Initialize the cookie jar
+        '   Initialize the cookie jar (a new one after a failed connection left none)
+        If Me.objCookieJar Is Nothing Then Me.objCookieJar = New System.Net.CookieContainer
         Me.objHTTPRequest.CookieContainer = Me.objCookieJar
 
         Try
+            Me.objHTTPRequest.GetRequestStream().Write(Me.bPostData, 0, Me.bPostData.Length)
             '   Execute the request
             Me.objHTTPResponse = Me.objHTTPRequest.GetResponse()
 
@@ -193,6 +196,7 @@ Cleanup:
 
                 '   Get the start pos
                 intInstr = InStr(intStartPos, strXMLData, strTag)
+                If intInstr = 0 Then Exit Do
 
                 'Get the data pos
                 intEndInstr = InStr(intInstr, strXMLData, ":")
@@ -421,7 +425,7 @@ Cleanup:
         strMsg = Replace(strMsg, Chr(34), "'")
 
         'Build the post data
-        strParams = "msg=" & HttpUtility.UrlEncode(strMsg.Trim) & "&user=" & loginStr
+        strParams = "msg=" & HttpUtility.UrlEncode(strMsg.Trim) & "&user=" & HttpUtility.UrlEncode(loginStr)
 
         'Establish the web connection with the post data
         objHttpWebRequest = Net.HttpWebRequest.Create("http://www.support-site.example/XModuleSite/support/generate_XMSB_tracker.asp?" & strParams)
@@ -521,8 +525,8 @@ Cleanup:
         'Retrieve the channels data
         strData = RetrieveMasterChannelsList()
 
-        'Begin processing
-        intStartPos = 1
+        'Begin processing (an error text holds no category)
+        intStartPos = InStr(strData, "nhood:")
         Do While intStartPos > 0
             'Get the category
             strStartTag = "nhood:"
@@ -572,7 +576,7 @@ Cleanup:
                     intNamePos = InStr(InStr(intNumPos, strData, ","), strData, "name:") + 7
                     intEndPos = InStr(intNamePos, strData, Chr(34) & ",")
                     strChannel = Mid(strData, intNamePos, intEndPos - intNamePos)
-                    strChannel = Replace(Replace(strChannel, "- XL", "").Trim, "'", Chr(34))
+                    strChannel = objValidations.CheckString(Replace(Replace(strChannel, "- XL", "").Trim, "'", Chr(34)))
 
                     'Check if the channel exists
                     Call objDB.OpenDatabase()
@@ -656,7 +660,7 @@ Cleanup:
                     intNamePos = InStr(InStr(intNumPos, strData, ","), strData, "name:") + 7
                     intEndPos = InStr(intNamePos, strData, Chr(34) & ",")
                     strChannel = Mid(strData, intNamePos, intEndPos - intNamePos)
-                    strChannel = Replace(Replace(strChannel, "'", Chr(34)).Trim, "- XL", "").Trim
+                    strChannel = objValidations.CheckString(Replace(Replace(strChannel, "'", Chr(34)).Trim, "- XL", "").Trim)
 
                     'Check if the channel exists
                     Call objDB.OpenDatabase()
@@ -993,7 +997,7 @@ Cleanup:
         strVersionNumber = Mid(strPieces(1), 1, InStr(strPieces(1), "[/VERSION]") - 1)
 
         '.   Perform the version check
-        If Convert.ToInt64(Replace(strCurrentVersion, ".", "")) < Convert.ToInt64(Replace(strVersionNumber, ".", "")) Then
+        If New Version(strCurrentVersion) < New Version(strVersionNumber) Then
             Dim intCount As Integer
             Dim strTemp As String
 

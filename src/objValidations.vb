@@ -21,7 +21,7 @@ Public Class objValidations
 
         Dim iFirstSymbolLoc As Integer
         Dim iCurrentAtLocation As Integer
-        Dim iLocationOfPeriod As Integer
+        Dim iLocationOfPeriod As Integer = 1   ' without an '@' the suffix search starts at the beginning
 
         Dim iNumAtSymbols As Integer
 
@@ -82,9 +82,8 @@ Public Class objValidations
 
         strThisSuffix = Right(strEmail, Len(strEmail) - InStr(iLocationOfPeriod, strEmail, ".")).ToUpper
 
-        ' InStr finds the suffix anywhere in the dot-joined list, not only as a whole entry
-        ' between two dots.
-        If InStr(1, strValidSuffixes, strThisSuffix) = 0 Then
+        ' The suffix must be a whole entry of the dot-joined list, between two dots.
+        If InStr(1, strValidSuffixes & ".", "." & strThisSuffix & ".") = 0 Then
             strInvalidReason = strInvalidReason & vbNewLine & "-- The suffix of the email address is not valid (e.g., '.com', '.org', etc.)"
             bAddressPassed = False
         End If
@@ -163,9 +162,8 @@ Public Class objValidations
                 Exit Do
             End If
 
-            ' The search resumes after the ';' position, which was found before Replace shortened
-            ' the string.
-            iCurrentPointer = InStr(iReferencePointer + 1, strInput, "&#")
+            ' The search resumes where the replaced entity began, as Replace shortened the string.
+            iCurrentPointer = InStr(iCurrentPointer, strInput, "&#")
 
         Loop
 
@@ -205,9 +203,8 @@ Public Class objValidations
 
         iHexLetterOfString = 0
 
-        ' Always reads the first 7 characters, so input shorter than 7 throws from Substring;
-        ' non-hex characters leave 0.
-        For iloop = 0 To 6
+        ' Reads at most the first 7 characters; non-hex characters leave 0.
+        For iloop = 0 To Math.Min(strInput.Length, 7) - 1
             strNumbersAndLetters(iloop) = strInput.Substring(iloop, 1)
 
             Select Case strNumbersAndLetters(iloop)

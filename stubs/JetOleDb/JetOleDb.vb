@@ -1,8 +1,8 @@
 ' Stand-in for the Jet OLE DB provider, which Mono does not implement (System.Data.OleDb throws
 ' NotImplementedException). These classes sit in the root namespace, so the program's
 ' "Imports System.Data.OleDb" files bind to them; they hand the work to SQLite (Mono.Data.Sqlite)
-' and do to the Jet SQL as written what Jet did: UCase() and CStr(), "+" joining text, IsNull(x),
-' and a derived table's inner aliases used outside it. Text compares without case in the schema.
+' and do to the Jet SQL as written what Jet did: UCase() and CStr(), "+" joining text and
+' IsNull(x). Text compares without case in the schema.
 Imports System.IO
 Imports System.Text
 Imports System.Text.RegularExpressions
@@ -117,23 +117,7 @@ Friend Module JetSql
                 sb.Append(ch)
             End If
         Next
-        strSQL = Regex.Replace(sb.ToString(), "\bIsNull\(([^()]*)\)", "(($1) IS NULL)", RegexOptions.IgnoreCase)
-        ' (SELECT b.*, c.* FROM ...) d: outside the brackets, b. and c. stand for d.
-        Dim m As Match = Regex.Match(strSQL, "\(SELECT\s+(\w+)\.\*\s*,\s*(\w+)\.\*", RegexOptions.IgnoreCase)
-        If m.Success Then
-            Dim depth As Integer = 0, close As Integer = m.Index
-            Do
-                If strSQL(close) = "("c Then depth += 1
-                If strSQL(close) = ")"c Then depth -= 1
-                close += 1
-            Loop Until depth = 0
-            Dim strAlias As String = Regex.Match(strSQL.Substring(close), "^\s*(\w+)").Groups(1).Value
-            Dim inner As String = "\b(" & m.Groups(1).Value & "|" & m.Groups(2).Value & ")\."
-            strSQL = Regex.Replace(strSQL.Substring(0, m.Index), inner, strAlias & ".") & _
-                     strSQL.Substring(m.Index, close - m.Index) & _
-                     Regex.Replace(strSQL.Substring(close), inner, strAlias & ".")
-        End If
-        Return strSQL
+        Return Regex.Replace(sb.ToString(), "\bIsNull\(([^()]*)\)", "(($1) IS NULL)", RegexOptions.IgnoreCase)
     End Function
 
     <SqliteFunction(Name:="UCase", Arguments:=1, FuncType:=FunctionType.Scalar)> _

@@ -58,11 +58,13 @@ Module Program
                 If intColon > 0 Then headers(strLine.Substring(0, intColon).Trim) = strLine.Substring(intColon + 1).Trim
                 strLine = reader.ReadLine()
             Loop
+            Dim body(If(headers.ContainsKey("Content-Length"), CInt(headers("Content-Length")), 0) - 1) As Char
+            reader.ReadBlock(body, 0, body.Length)
             Dim strTarget As String = strRequest.Split(" "c)(1)
             If strTarget.StartsWith("/") AndAlso headers.ContainsKey("Host") Then strTarget = "http://" & headers("Host") & strTarget
             Dim objReply As Reply
             Try
-                objReply = Answer(New Uri(strTarget), If(headers.ContainsKey("Cookie"), headers("Cookie"), ""))
+                objReply = Answer(New Uri(strTarget), If(headers.ContainsKey("Cookie"), headers("Cookie"), ""), New String(body))
             Catch ex As Exception
                 objReply = New Reply(ex.Message) With {.Status = "500 Internal Server Error"}
             End Try
@@ -80,11 +82,12 @@ Module Program
         End Using
     End Sub
 
-    Private Function Answer(ByVal uri As Uri, ByVal strCookies As String) As Reply
+    Private Function Answer(ByVal uri As Uri, ByVal strCookies As String, ByVal strBody As String) As Reply
         Dim query = HttpUtility.ParseQueryString(uri.Query)
         Select Case (uri.Host & uri.AbsolutePath).ToLower
             Case "xmro.xmradio.com/xstream/login_servlet.jsp"
-                Return Login(query("user_id"), query("pword"))
+                Dim form = HttpUtility.ParseQueryString(strBody)
+                Return Login(form("user_id"), form("pword"))
             Case "xmro.xmradio.com/xstream/end_session.jsp"
                 SyncLock dictSessions
                     dictSessions.Remove(SessionOf(strCookies))
@@ -118,7 +121,7 @@ Module Program
         Return New Reply("<html>not found</html>") With {.Status = "404 Not Found"}
     End Function
 
-    ' Two session cookies for the whole service when user_id and pword match an account; otherwise
+    ' Two session cookies for the whole service when the posted user_id and pword match an account; otherwise
     ' a page without cookies, which the program takes as a refused login.
     Private Function Login(ByVal strUser As String, ByVal strPassword As String) As Reply
         If Not Records("accounts.txt").Any(Function(a) a(0).Equals(strUser, StringComparison.OrdinalIgnoreCase) AndAlso a(1) = strPassword) Then

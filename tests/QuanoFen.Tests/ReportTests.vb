@@ -2,10 +2,10 @@
 Public Class ReportTests
     Private Const DJ As String = "dj@example.com"
 
-    Private Shared Function ReportText(ByVal strRpt As String, ByVal strFile As String, Optional ByVal playlist As objPlaylist = Nothing) As String
+    Private Shared Function ReportText(ByVal strRpt As String, ByVal strFile As String, Optional ByVal playlist As objPlaylist = Nothing, Optional ByVal strLogin As String = DJ) As String
         Dim strPdf As String = Path.Combine(Application.StartupPath, "Playlists", "dj", strFile)
         File.Delete(strPdf)
-        Using frm As New frmReportGenerator With {.strLogin = DJ, .strRpt = strRpt, .playlistObj = playlist}
+        Using frm As New frmReportGenerator With {.strLogin = strLogin, .strRpt = strRpt, .playlistObj = playlist}
             Dialogs(Sub() frm.Show())
         End Using
         Return File.ReadAllText(strPdf, Text.Encoding.GetEncoding("ISO-8859-1"))
@@ -40,6 +40,22 @@ Public Class ReportTests
         Assert.Contains("(Notify_Me | Blondie | Call Me | ) '", strPdf)
         Assert.DoesNotContain("Chic", strPdf)
         Assert.DoesNotContain("Abba", strPdf)
+
+        ' A login that is a plain name, with no "@", gets its report too
+        Assert.StartsWith("%PDF-1.4", ReportText("Notify_Me_Selections", "My NotifyMe Selections.pdf", strLogin:="dj"))
+    End Sub
+
+    <Fact>
+    Public Sub TheMemoryReportWindowStaysOpenWhenItsPdfCannotBeShown()
+        Try
+            FreshDatabase()
+            LogIn("listener@example.com", "radio123").cMenuMemorySubB.PerformClick()
+            Dim frm As frmManageMemory = Application.OpenForms.OfType(Of frmManageMemory).Single()
+            Assert.Equal({"Report Generation Notification"}, Dialogs(Sub() frm.btnPrint.PerformClick()))
+            Assert.True(Application.OpenForms.OfType(Of frmReportGenerator).Single().Visible)
+        Finally
+            CloseForms()
+        End Try
     End Sub
 
 End Class

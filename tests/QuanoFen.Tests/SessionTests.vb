@@ -26,7 +26,7 @@ Public Class SessionTests
         Dim stored As List(Of String) = Rows("SELECT a.Channel_ID, a.Channel_Name, b.Category_Name, a.XL_Channel, a.Email_Address FROM xmodChannels a INNER JOIN xmodCategories b ON a.Category_ID = b.Category_ID ORDER BY a.Channel_ID")
         Assert.Equal({"6|The 60S|Decades|0|the60s@xm.example", "7|The 70S|Decades|0|the70s@xm.example", "8|The 80S|Decades|0|the80s@xm.example", _
                       "46|Top Tracks|Rock|0|toptracks@xm.example", "47|Fine Tuning|Rock|1|finetuning@xm.example", _
-                      "70|Real Jazz|Jazz & Blues|0|realjazz@xm.example", "74|Bluesville|Jazz & Blues|0|bluesville@xm.example"}, stored)
+                      "70|Real Jazz|Jazz & Blues|0|realjazz@xm.example", "74|Blues & Roots|Jazz & Blues|0|bluesville@xm.example"}, stored)
 
         ' As if the list had been downloaded a week ago: a second login changes no channel row
         Dim db As New objDatabaseAccess
@@ -46,6 +46,27 @@ Public Class SessionTests
         Dim row7 As DataRow = dt.Select("XM = 7")(0)
         Assert.Equal("The 70S", row7("Name"))
         Assert.Contains(row7("Artist") & " - " & row7("Song"), {"Donna Summer - Hot Stuff", "Chic - Le Freak", "Blondie - Call Me", "Earth Wind & Fire - September"})
+        ' An entity right after an unknown one is decoded too
+        Assert.Equal("Kids' Stuff", New objValidations().CheckString("Kids&#9999;&#39; Stuff"))
+    End Sub
+
+    <Fact>
+    Public Sub WithTheServiceUnreachableNothingIsParsedOrChangedAndTheSessionLogsInAgainAfterwards()
+        FreshDatabase()
+        Dim session As objSession = LoggedIn()
+        session.ValidateChannels()
+        Dim before As List(Of String) = Rows("SELECT * FROM xmodChannels ORDER BY Channel_ID")
+        Dim proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:1")
+        Try
+            Assert.NotEqual("YES", session.EstablishURIConnection(USER, PASSWORD))
+            session.ValidateChannels()
+            Assert.Equal({"0|Test Artist|Test Song|Test Album|Test Name|Test Description"}, Lines(session.ParseXMLData(session.DetermineChannelData("all"), True)))
+        Finally
+            Net.WebRequest.DefaultWebProxy = proxy
+        End Try
+        Assert.Equal(before, Rows("SELECT * FROM xmodChannels ORDER BY Channel_ID"))
+        Assert.Equal("YES", session.RefreshConnection())
     End Sub
 
     <Fact>
@@ -61,7 +82,7 @@ Public Class SessionTests
     <Fact>
     Public Sub AnUpdateIsOffered()
         Dim dt As DataTable = New objSession().CheckForUpdates()
-        Assert.Equal("1.0.1.0|12/01/2026|Presets fill the first free position;", _
+        Assert.Equal("1.1|12/01/2026|Presets fill the first free position;", _
                      dt.Rows(0)("Version_Number") & "|" & dt.Rows(0)("Release_Date") & "|" & dt.Rows(0)("Enhancements"))
         Assert.Equal(2, Split(dt.Rows(0)("Repairs").ToString(), ";").Length - 1)
     End Sub

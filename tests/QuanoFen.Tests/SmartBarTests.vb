@@ -14,6 +14,12 @@ Public Class SmartBarTests
             Assert.EndsWith("/stream/ch7-high.asx", bar.wmPlayer.URL)
             Assert.Contains(bar.selectionObj.SongTitle, bar.lblNowPlaying.Text)
             Assert.NotEqual("", bar.selectionObj.SongTitle)
+
+            ' A channel of the line-up that the song list lacks has no song to show
+            Call New objDatabaseAccess().ExecuteQuery("INSERT INTO xmodChannels (Channel_ID, Channel_Name, Category_ID, XL_Channel, Channel_Description) VALUES (99, 'Off Air', 1, 0, 'Not on now')")
+            bar.blnInducePlayback = False
+            bar.RefreshPlayback(99)
+            Assert.True(WaitFor(Function() bar.selectionObj.SongTitle = "" AndAlso Not bar.BackgroundWorker1.IsBusy))
         Finally
             CloseForms()
         End Try
@@ -97,6 +103,18 @@ Public Class SmartBarTests
                 Assert.Equal(If(strCode = "abc123", {"Enter Access Code"}, {"Enter Access Code", "Invalid Filtering Access Code"}), captions)
             Next
             Assert.Single(Application.OpenForms.OfType(Of frmManageFiltering))
+
+            ' The hidden hard disable takes the account's password, not just the key combination
+            Dim hardDisable As Reflection.MethodInfo = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            For Each strPassword As String In {"wrong", PASSWORD}
+                Dim captions As List(Of String) = Dialogs(Sub() hardDisable.Invoke(bar, {New KeyEventArgs(Keys.Control Or Keys.Alt Or Keys.Shift Or Keys.R)}), _
+                    Sub(frm)
+                        If TypeOf frm Is frmInputbox Then CType(frm, frmInputbox).txtEntry.Text = strPassword
+                        If TypeOf frm Is frmInputbox Then CType(frm, frmInputbox).btnOK.PerformClick() Else frm.Controls.OfType(Of Button).Single(Function(b) b.Text = "OK").PerformClick()
+                    End Sub)
+                Assert.Equal({"Channel Filtering Hard Disable", "Channel Filtering Hard Disable", If(strPassword = "wrong", "Invalid Filtering Access Code", "Channel Filtering Hard Disable")}, captions)
+                Assert.Equal(strPassword = "wrong", bar.loginObj.ChannelFilteringLocked)
+            Next
         Finally
             CloseForms()
         End Try
@@ -270,18 +288,43 @@ Public Class SmartBarTests
         Try
             FreshDatabase()
             Dim bar As frmController = LogIn(USER, PASSWORD)
+            ' The default list (47) with a channel added to it: all of it is shown, and 46 is not offered again
+            Assert.Equal(0, New objChannel().AddToBlockedChannelsList(47, USER))
             Assert.Equal(0, New objChannel().AddToBlockedChannelsList(46, USER))
             bar.loginObj.RefreshLists()
             bar.btnBlocked.PerformClick()
             Dim frm As frmManageFiltering = Application.OpenForms.OfType(Of frmManageFiltering).Single()
-            Assert.Equal(1, frm.gridFiltered.Rows.Count)
+            Assert.Equal(2, frm.cboFilterType.SelectedIndex)
+            Assert.Equal(2, frm.gridFiltered.Rows.Count)
+            frm.cboCategory.Text = "Rock"
+            Assert.Empty(frm.cboChannel.Items)
 
+            frm.gridFiltered.SelectAll()
             Dialogs(Sub() frm.btnRemove.PerformClick())
             Assert.Equal(0, frm.gridFiltered.Rows.Count)
             Dialogs(Sub() frm.btnChangeType.PerformClick())
             frm.cboFilterType.SelectedIndex = 1
             Application.DoEvents()
             Assert.Equal(bar.loginObj.ExplicitChannelsList.Tables(0).Rows.Count, frm.gridFiltered.Rows.Count)
+        Finally
+            CloseForms()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ABlockedChannelIsRefusedInWhatsOnAndTheSongsKeepRefreshing()
+        Try
+            Dim bar As frmController = PlayingBar()
+            Assert.Equal(0, New objChannel().AddToBlockedChannelsList(46, USER))
+            bar.loginObj.ChannelFilteringEnabled = True
+            bar.loginObj.RefreshLists()
+            bar.btnWhatsOn.PerformClick()
+            Dim frm As frmWhatsOn = Application.OpenForms.OfType(Of frmWhatsOn).Single()
+            frm.gridWhatsOn.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(0).Value) = 46).Selected = True
+            Dim doubleClick As Reflection.MethodInfo = GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Assert.Equal({"Blocked Channel Notification"}, Dialogs(Sub() doubleClick.Invoke(frm.gridWhatsOn, {EventArgs.Empty})))
+            Assert.Equal(7, bar.channelObj.ChannelID)
+            Assert.True(bar.tmrRefreshSongInfo.Enabled)
         Finally
             CloseForms()
         End Try
