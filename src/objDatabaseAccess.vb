@@ -74,7 +74,7 @@ Public Class objDatabaseAccess
 
     End Sub
 
-    Public Function RetrieveRecords(ByVal strSQL As String) As DataSet
+    Public Function RetrieveRecords(ByVal strSQL As String, ByVal ParamArray values() As Object) As DataSet
         'Attempts to retrieve the existing records from the SQL query string passed to
         'this function.
         'If the connection is already open then the query is executed; otherwise the
@@ -90,6 +90,9 @@ Public Class objDatabaseAccess
         Try
             strErrorMsg = ""                            'Initialize error message
             objComm = New OleDbCommand(strSQL, objOLEDBConn)    'Create new command object
+            For Each value As Object In values          'Values for the ? parameters, in order
+                objComm.Parameters.AddWithValue("?", value)
+            Next
             objDA = New OleDbDataAdapter(objComm)       'Create new data adapter
             objDS = New DataSet                         'Create a new empty dataset
 

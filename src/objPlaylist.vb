@@ -91,9 +91,9 @@ Public Class objPlaylist
                 intResult = 301          'Playlist record not inserted
             Else
                 intResult = 0
-                'After success, retrieve the primary key value and store it in the playlist ID property
-                strInsert = "SELECT MAX(Archive_ID) FROM xmodPlaylistArchive"
-                dsCheck = rsAdd.RetrieveRecords(strInsert)
+                'After success, retrieve the primary key value of this user's playlist of this name and store it in the playlist ID property
+                strInsert = "SELECT Archive_ID FROM xmodPlaylistArchive WHERE UCase(Login_ID)=? AND Playlist_Name=?"
+                dsCheck = rsAdd.RetrieveRecords(strInsert, strLogin.ToUpper, Replace(strPName, "'", """"))
 
                 If Not dsCheck Is Nothing Then
                     If dsCheck.Tables(0).Rows.Count > 0 Then

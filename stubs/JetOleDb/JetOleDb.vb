@@ -1,8 +1,8 @@
 ' Stand-in for the Jet OLE DB provider, which Mono does not implement (System.Data.OleDb throws
 ' NotImplementedException). These classes sit in the root namespace, so the program's
 ' "Imports System.Data.OleDb" files bind to them; they hand the work to SQLite (Mono.Data.Sqlite)
-' and do to the Jet SQL as written what Jet did: UCase() and CStr(), "+" joining text and
-' IsNull(x). Text compares without case in the schema.
+' and do to the Jet SQL as written what Jet did: UCase() and CStr(), "+" joining text, IsNull(x),
+' and a derived table's inner aliases used outside it. Text compares without case in the schema.
 Imports System.IO
 Imports System.Text
 Imports System.Text.RegularExpressions
@@ -58,12 +58,30 @@ Public Class OleDbCommand
         Command = New SqliteCommand(JetSql.Translate(strSQL), conn.Connection)
     End Sub
 
+    ' Jet's parameters are "?" in the SQL, bound in order whatever their names: so are SQLite's
+    ' unnamed ones.
+    Public ReadOnly Property Parameters() As OleDbParameterCollection
+        Get
+            Return New OleDbParameterCollection With {.Command = Command}
+        End Get
+    End Property
+
     Public Function ExecuteNonQuery() As Integer
         Return Command.ExecuteNonQuery()
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Command.Dispose()
+    End Sub
+
+End Class
+
+Public Class OleDbParameterCollection
+
+    Friend Command As SqliteCommand
+
+    Public Sub AddWithValue(ByVal name As String, ByVal value As Object)
+        Command.Parameters.Add(New SqliteParameter With {.Value = value})
     End Sub
 
 End Class
@@ -117,7 +135,23 @@ Friend Module JetSql
                 sb.Append(ch)
             End If
         Next
-        Return Regex.Replace(sb.ToString(), "\bIsNull\(([^()]*)\)", "(($1) IS NULL)", RegexOptions.IgnoreCase)
+        strSQL = Regex.Replace(sb.ToString(), "\bIsNull\(([^()]*)\)", "(($1) IS NULL)", RegexOptions.IgnoreCase)
+        ' (SELECT b.*, c.* FROM ...) d: outside the brackets, b. and c. stand for d.
+        Dim m As Match = Regex.Match(strSQL, "\(SELECT\s+(\w+)\.\*\s*,\s*(\w+)\.\*", RegexOptions.IgnoreCase)
+        If m.Success Then
+            Dim depth As Integer = 0, close As Integer = m.Index
+            Do
+                If strSQL(close) = "("c Then depth += 1
+                If strSQL(close) = ")"c Then depth -= 1
+                close += 1
+            Loop Until depth = 0
+            Dim strAlias As String = Regex.Match(strSQL.Substring(close), "^\s*(\w+)").Groups(1).Value
+            Dim inner As String = "\b(" & m.Groups(1).Value & "|" & m.Groups(2).Value & ")\."
+            strSQL = Regex.Replace(strSQL.Substring(0, m.Index), inner, strAlias & ".") & _
+                     strSQL.Substring(m.Index, close - m.Index) & _
+                     Regex.Replace(strSQL.Substring(close), inner, strAlias & ".")
+        End If
+        Return strSQL
     End Function
 
     <SqliteFunction(Name:="UCase", Arguments:=1, FuncType:=FunctionType.Scalar)> _

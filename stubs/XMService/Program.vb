@@ -86,7 +86,7 @@ Module Program
         Dim query = HttpUtility.ParseQueryString(uri.Query)
         Select Case (uri.Host & uri.AbsolutePath).ToLower
             Case "xmro.xmradio.com/xstream/login_servlet.jsp"
-                Dim form = HttpUtility.ParseQueryString(strBody)
+                Dim form = HttpUtility.ParseQueryString(If(strBody <> "", strBody, uri.Query))
                 Return Login(form("user_id"), form("pword"))
             Case "xmro.xmradio.com/xstream/end_session.jsp"
                 SyncLock dictSessions
@@ -121,8 +121,8 @@ Module Program
         Return New Reply("<html>not found</html>") With {.Status = "404 Not Found"}
     End Function
 
-    ' Two session cookies for the whole service when the posted user_id and pword match an account; otherwise
-    ' a page without cookies, which the program takes as a refused login.
+    ' Two session cookies for the whole service when user_id and pword (posted, or in the address)
+    ' match an account; otherwise a page without cookies, which the program takes as a refused login.
     Private Function Login(ByVal strUser As String, ByVal strPassword As String) As Reply
         If Not Records("accounts.txt").Any(Function(a) a(0).Equals(strUser, StringComparison.OrdinalIgnoreCase) AndAlso a(1) = strPassword) Then
             Return New Reply("<html>The login e-mail or password is not valid.</html>")

@@ -16,6 +16,26 @@ Public Class SessionTests
         Assert.Equal("NO", session.EstablishURIConnection(USER, "wrong"))
         Assert.Equal("NO", session.EstablishURIConnection("nobody@example.com", PASSWORD))
         Assert.Equal("YES", session.EstablishURIConnection(" " & USER & " ", PASSWORD))
+
+        ' The password is posted in the request's body, not written in its address
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Dim strRequest As String = ""
+        Dim capture As Threading.Tasks.Task = Threading.Tasks.Task.Run(Sub()
+                                                                            Using client As Net.Sockets.TcpClient = listener.AcceptTcpClient()
+                                                                                strRequest = New StreamReader(client.GetStream()).ReadLine()
+                                                                            End Using
+                                                                        End Sub)
+        Dim proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & CType(listener.LocalEndpoint, Net.IPEndPoint).Port)
+        Try
+            session.EstablishURIConnection(USER, PASSWORD)
+            capture.Wait()
+        Finally
+            Net.WebRequest.DefaultWebProxy = proxy
+            listener.Stop()
+        End Try
+        Assert.StartsWith("POST http://xmro.xmradio.com/xstream/login_servlet.jsp HTTP/", strRequest)
     End Sub
 
     <Fact>
