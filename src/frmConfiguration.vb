@@ -298,9 +298,9 @@ Public Class frmConfiguration
         Dim strTextMsg As String = ""
         Dim strTrackerURL As String = ""
 
-        ' LoginID must contain "@". The text before it names the image, so "user@host" gives
-        ' "user_tracker.jpg".
-        strTrackerURL = "http://www.tracker-host.example/XModuleSite/tracker/" + Mid(loginObj.LoginID, 1, InStr(loginObj.LoginID, "@") - 1).Trim + "_" + "tracker.jpg"
+        ' The text before the "@" (a LoginID without one is taken whole) names the image, so
+        ' "user@host" gives "user_tracker.jpg".
+        strTrackerURL = "http://www.tracker-host.example/XModuleSite/tracker/" + Mid(loginObj.LoginID, 1, InStr(loginObj.LoginID & "@", "@") - 1).Trim + "_" + "tracker.jpg"
 
         strTextMsg = "For typical web forums, to use the Tracker feature with your profile signature, enter the following exactly as displayed (your login ID tag has already been supplied):" & vbNewLine & vbNewLine & _
                      "[img]" + strTrackerURL + "[/img]" & vbNewLine & vbNewLine & _

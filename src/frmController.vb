@@ -1003,7 +1003,7 @@ Public Class frmController
         str = Replace(str, "<chid>", "XM " & channelObj.ChannelID.ToString)
         str = Replace(str, "<chname>", Replace(channelObj.ChannelName, "'", """"))
 
-        intCharLoc = InStr(loginObj.LoginID, "@")
+        intCharLoc = InStr(loginObj.LoginID & "@", "@")
         connObj.RefreshTrackerImage(Mid(loginObj.LoginID, 1, intCharLoc - 1).Trim, str)
     End Sub
 

@@ -14,12 +14,6 @@ Public Class SmartBarTests
             Assert.EndsWith("/stream/ch7-high.asx", bar.wmPlayer.URL)
             Assert.Contains(bar.selectionObj.SongTitle, bar.lblNowPlaying.Text)
             Assert.NotEqual("", bar.selectionObj.SongTitle)
-
-            ' A channel of the line-up that the song list lacks has no song to show
-            Call New objDatabaseAccess().ExecuteQuery("INSERT INTO xmodChannels (Channel_ID, Channel_Name, Category_ID, XL_Channel, Channel_Description) VALUES (99, 'Off Air', 1, 0, 'Not on now')")
-            bar.blnInducePlayback = False
-            bar.RefreshPlayback(99)
-            Assert.True(WaitFor(Function() bar.selectionObj.SongTitle = "" AndAlso Not bar.BackgroundWorker1.IsBusy))
         Finally
             CloseForms()
         End Try
@@ -306,6 +300,29 @@ Public Class SmartBarTests
             frm.cboFilterType.SelectedIndex = 1
             Application.DoEvents()
             Assert.Equal(bar.loginObj.ExplicitChannelsList.Tables(0).Rows.Count, frm.gridFiltered.Rows.Count)
+        Finally
+            CloseForms()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AChannelOfTheLineUpThatTheSongListLacksPlaysWithNoSongFromTheBarOrAPreset()
+        Try
+            Dim bar As frmController = PlayingBar()
+            Call New objDatabaseAccess().ExecuteQuery("INSERT INTO xmodChannels (Channel_ID, Channel_Name, Category_ID, XL_Channel, Channel_Description) VALUES (99, 'Off Air', 1, 0, 'Not on now')")
+            bar.blnInducePlayback = False
+            bar.RefreshPlayback(99)
+            Assert.True(WaitFor(Function() bar.selectionObj.SongTitle = "" AndAlso Not bar.BackgroundWorker1.IsBusy))
+
+            Assert.Equal(0, New objChannel().AddToPresets(99, USER))
+            bar.loginObj.RefreshLists()
+            bar.cMenuPresetsSubB.PerformClick()
+            Dim frm As frmManagePresets = Application.OpenForms.OfType(Of frmManagePresets).Single()
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.pct1, {EventArgs.Empty})
+            frm.btnLoad.PerformClick()
+            Assert.Equal(99, bar.channelObj.ChannelID)
+            Assert.Equal("", bar.selectionObj.SongTitle)
+            Assert.True(bar.tmrRefreshSongInfo.Enabled)
         Finally
             CloseForms()
         End Try
