@@ -167,7 +167,7 @@ Public Class frmController
             If blnResponse = DialogResult.OK Then
                 ' Only the account holder may: the password is checked by the service in a session of its own
                 If New objSession().EstablishURIConnection(loginObj.LoginID, frmInputbox.InputBox("Enter the password of this account:", "Channel Filtering Hard Disable", "")) <> "YES" Then
-                    MessageBox.Show("Invalid password entered - Access denied.", "Invalid Filtering Access Code", MessageBoxButtons.OK)
+                    MessageBox.Show("Invalid password entered - Access denied.", "Channel Filtering Hard Disable", MessageBoxButtons.OK)
                     Exit Sub
                 End If
                 loginObj.ChannelFilteringLocked = False

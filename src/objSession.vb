@@ -48,7 +48,11 @@ Public Class objSession
         Me.objHTTPRequest.CookieContainer = Me.objCookieJar
 
         Try
-            Me.objHTTPRequest.GetRequestStream().Write(Me.bPostData, 0, Me.bPostData.Length)
+            '   Send the post data
+            Using objStream As Stream = Me.objHTTPRequest.GetRequestStream()
+                objStream.Write(Me.bPostData, 0, Me.bPostData.Length)
+            End Using
+
             '   Execute the request
             Me.objHTTPResponse = Me.objHTTPRequest.GetResponse()
 

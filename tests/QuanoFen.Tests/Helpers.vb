@@ -91,6 +91,12 @@ Public Module Helpers
         Loop
     End Sub
 
+    ' Raises an event of a control or tray icon as the user's key or mouse does, through its own
+    ' On... method (e.g. "OnDoubleClick").
+    Public Sub Raise(ByVal target As Object, ByVal strMethod As String, ByVal args As EventArgs)
+        target.GetType().GetMethod(strMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {args})
+    End Sub
+
     ' Clicks a button of a form, as the user does.
     Public Sub Click(ByVal frm As Form, ByVal strButton As String)
         CType(frm.Controls.Find(strButton, True)(0), Button).PerformClick()

@@ -39,7 +39,7 @@ Public Class SessionTests
     End Sub
 
     <Fact>
-    Public Sub TheChannelListIsStoredAndASecondLoginKeepsItsRowsAndEmailAddresses()
+    Public Sub TheChannelListIsStoredAndNeitherASecondLoginNorAnUnreachableServiceChangesItsRowsOrEmailAddresses()
         FreshDatabase()
         Dim session As objSession = LoggedIn()
         session.ValidateChannels()
@@ -54,6 +54,19 @@ Public Class SessionTests
         Dim before As List(Of String) = Rows("SELECT * FROM xmodChannels ORDER BY Channel_ID")
         LoggedIn().ValidateChannels()
         Assert.Equal(before, Rows("SELECT * FROM xmodChannels ORDER BY Channel_ID"))
+
+        ' With the service unreachable nothing is parsed or stored, and the session logs in again afterwards
+        Dim proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:1")
+        Try
+            Assert.NotEqual("YES", session.EstablishURIConnection(USER, PASSWORD))
+            session.ValidateChannels()
+            Assert.Equal({"0|Test Artist|Test Song|Test Album|Test Name|Test Description"}, Lines(session.ParseXMLData(session.DetermineChannelData("all"), True)))
+        Finally
+            Net.WebRequest.DefaultWebProxy = proxy
+        End Try
+        Assert.Equal(before, Rows("SELECT * FROM xmodChannels ORDER BY Channel_ID"))
+        Assert.Equal("YES", session.RefreshConnection())
     End Sub
 
     <Fact>
@@ -68,25 +81,6 @@ Public Class SessionTests
         Assert.Contains(row7("Artist") & " - " & row7("Song"), {"Donna Summer - Hot Stuff", "Chic - Le Freak", "Blondie - Call Me", "Earth Wind & Fire - September"})
         ' An entity right after an unknown one is decoded too
         Assert.Equal("Kids' Stuff", New objValidations().CheckString("Kids&#9999;&#39; Stuff"))
-    End Sub
-
-    <Fact>
-    Public Sub WithTheServiceUnreachableNothingIsParsedOrChangedAndTheSessionLogsInAgainAfterwards()
-        FreshDatabase()
-        Dim session As objSession = LoggedIn()
-        session.ValidateChannels()
-        Dim before As List(Of String) = Rows("SELECT * FROM xmodChannels ORDER BY Channel_ID")
-        Dim proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
-        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:1")
-        Try
-            Assert.NotEqual("YES", session.EstablishURIConnection(USER, PASSWORD))
-            session.ValidateChannels()
-            Assert.Equal({"0|Test Artist|Test Song|Test Album|Test Name|Test Description"}, Lines(session.ParseXMLData(session.DetermineChannelData("all"), True)))
-        Finally
-            Net.WebRequest.DefaultWebProxy = proxy
-        End Try
-        Assert.Equal(before, Rows("SELECT * FROM xmodChannels ORDER BY Channel_ID"))
-        Assert.Equal("YES", session.RefreshConnection())
     End Sub
 
     <Fact>
