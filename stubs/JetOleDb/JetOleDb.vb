@@ -53,18 +53,12 @@ Public Class OleDbCommand
     Implements IDisposable
 
     Friend ReadOnly Command As SqliteCommand
+    Public ReadOnly Parameters As OleDbParameterCollection
 
     Public Sub New(ByVal strSQL As String, ByVal conn As OleDbConnection)
         Command = New SqliteCommand(JetSql.Translate(strSQL), conn.Connection)
+        Parameters = New OleDbParameterCollection With {.Command = Command}
     End Sub
-
-    ' Jet's parameters are "?" in the SQL, bound in order whatever their names: so are SQLite's
-    ' unnamed ones.
-    Public ReadOnly Property Parameters() As OleDbParameterCollection
-        Get
-            Return New OleDbParameterCollection With {.Command = Command}
-        End Get
-    End Property
 
     Public Function ExecuteNonQuery() As Integer
         Return Command.ExecuteNonQuery()
@@ -76,6 +70,8 @@ Public Class OleDbCommand
 
 End Class
 
+' Jet's parameters are "?" in the SQL, bound in order whatever their names: so are SQLite's
+' unnamed ones.
 Public Class OleDbParameterCollection
 
     Friend Command As SqliteCommand
