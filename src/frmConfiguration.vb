@@ -127,7 +127,7 @@ Public Class frmConfiguration
 
             ' When the stored alarm time formats as blank, the picker defaults to one hour from
             ' now.
-            If (.AlarmTime).ToShortTimeString.ToString.Trim = "" Then
+            If .AlarmTime.ToShortTimeString.Trim = "" Then
                 dtTime.Value = Now.AddHours(1)
             Else
                 dtTime.Value = .AlarmTime

@@ -675,7 +675,7 @@ Public Class frmController
                                     Dim filtStr As String, intFilterCh As Integer
                                     For z As Integer = 0 To currTbl.Rows.Count - 1 Step 1
                                         filtStr = currTbl.Rows(z).Item("Channel").ToString
-                                        intFilterCh = filtStr.Substring(3, (filtStr.IndexOf("-") - 3)).ToString.Trim
+                                        intFilterCh = filtStr.Substring(3, (filtStr.IndexOf("-") - 3)).Trim
                                         'The current selection happens to be playing on one of the blocked Channels.
                                         If CInt(dtWhatsOn.Rows(drow).Item("XM").ToString) = intFilterCh Then
                                             Me.Cursor = Cursors.Default
@@ -741,7 +741,7 @@ Public Class frmController
                                     Dim filtStr As String, intFilterCh As Integer
                                     For z As Integer = 0 To currTbl.Rows.Count - 1 Step 1
                                         filtStr = currTbl.Rows(z).Item("Channel").ToString
-                                        intFilterCh = filtStr.Substring(3, (filtStr.IndexOf("-") - 3)).ToString.Trim
+                                        intFilterCh = filtStr.Substring(3, (filtStr.IndexOf("-") - 3)).Trim
                                         'The current selection happens to be playing on one of the blocked Channels.
                                         If CInt(dtWhatsOn.Rows(drow).Item("XM").ToString) = intFilterCh Then
                                             Me.Cursor = Cursors.Default

@@ -179,7 +179,7 @@ Public Class frmManageFiltering
                             ' before the first hyphen, e.g. "ABC 23 - Name" gives 23; without a
                             ' hyphen after position 3, or with non-numeric text, Substring or CInt
                             ' throws.
-                            If CInt(dtChannels.Rows(i).Item("Channel_ID").ToString) = CInt(strTemp.Substring(3, strTemp.IndexOf("-") - 3).ToString.Trim) Then
+                            If CInt(dtChannels.Rows(i).Item("Channel_ID").ToString) = CInt(strTemp.Substring(3, strTemp.IndexOf("-") - 3).Trim) Then
                                 blnExists = True
                                 Exit For
                             End If
@@ -341,7 +341,7 @@ Public Class frmManageFiltering
         blnErr = False
         For intLoop = 0 To dtFilter.Rows.Count - 1
             strChnl = dtFilter.Rows(intLoop).Item("Channel").ToString
-            intChnlID = CInt(strChnl.Substring(3, strChnl.IndexOf("-") - 3).ToString.Trim)
+            intChnlID = CInt(strChnl.Substring(3, strChnl.IndexOf("-") - 3).Trim)
             lngTemp = objChnnl.AddToBlockedChannelsList(intChnlID, loginObj.LoginID)
             ' Any positive return counts as failure. The loop stops there, and channels already
             ' added stay in the blocked list.
@@ -465,7 +465,7 @@ Public Class frmManageFiltering
 
         For intLoop = 0 To gridFiltered.SelectedRows().Count - 1
             strTemp = gridFiltered.SelectedRows(intLoop).Cells(0).Value.ToString
-            intChnlID = CInt(strTemp.Substring(3, strTemp.IndexOf("-") - 3).ToString.Trim)
+            intChnlID = CInt(strTemp.Substring(3, strTemp.IndexOf("-") - 3).Trim)
             ' Builds one comma-separated ID list with a trailing comma. For example, rows for 23
             ' and 45 give "23,45,".
             strWork = strWork & intChnlID.ToString & ","

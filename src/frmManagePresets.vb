@@ -96,10 +96,10 @@ Public Class frmManagePresets
                         If pct.Name.Substring(3) = dsPresetsList.Tables(0).Rows(intCounter)("Preset_Position").ToString() And pct.Name <> "pctHide" Then
                             'The current Preset position is active.
                             blnMatched = True
-                            strPosition = CType(dsPresetsList.Tables(0).Rows(intCounter)("Preset_Position").ToString(), String)
-                            strCategory = CType(dsPresetsList.Tables(0).Rows(intCounter)("Category_Name").ToString(), String)
+                            strPosition = dsPresetsList.Tables(0).Rows(intCounter)("Preset_Position").ToString()
+                            strCategory = dsPresetsList.Tables(0).Rows(intCounter)("Category_Name").ToString()
                             strChannel = "XM " & dsPresetsList.Tables(0).Rows(intCounter)("Channel_ID").ToString() & " - " & dsPresetsList.Tables(0).Rows(intCounter)("Channel_Name").ToString()
-                            strDescription = CType(dsPresetsList.Tables(0).Rows(intCounter)("Channel_Description").ToString(), String)
+                            strDescription = dsPresetsList.Tables(0).Rows(intCounter)("Channel_Description").ToString()
                             intPctActive(CInt(pct.Name.Substring(3)) - 1) = 1
                             ' With no selection, the first match is enough. Otherwise the matching
                             ' row also fills the detail labels.
@@ -228,7 +228,7 @@ Public Class frmManagePresets
                 ' presets, and it must contain a "-". For "XM 25 - Jazz", IndexOf("-") is 6, so
                 ' Substring(3, 3) gives "25 ", which trims to 25. Without a "-" the length turns
                 ' negative and Substring throws.
-                intChannelID = CInt(strChannel.Substring(3, strChannel.IndexOf("-") - 3).ToString().Trim())
+                intChannelID = CInt(strChannel.Substring(3, strChannel.IndexOf("-") - 3).Trim())
                 For intPreset = 0 To (dsPresetsList.Tables(0).Rows.Count - 1)
                     If Me.intSelPosition = CInt(dsPresetsList.Tables(0).Rows(intPreset)("Preset_Position").ToString()) AndAlso CInt(dsPresetsList.Tables(0).Rows(intPreset)("Channel_ID").ToString()) = intChannelID Then
                         MessageBox.Show("This channel has been blocked from playback." & vbCrLf & "Refer to the Channel Filtering window to manage blocked channels.", "Blocked Channel Notification", MessageBoxButtons.OK)
@@ -270,9 +270,9 @@ Public Class frmManagePresets
         myParent.strPrevInfo = "Now Playing:  " & myParent.selectionObj.ArtistName & " - " & myParent.selectionObj.SongTitle
 
         If intCounter < dtSource.Rows.Count Then
-            myParent.selectionObj.ArtistName = Replace(CStr(dtSource.Rows(intCounter)("Artist").ToString()), "&", "&&&")
-            myParent.selectionObj.SongTitle = Replace(CStr(dtSource.Rows(intCounter)("Song").ToString()), "&", "&&&")
-            myParent.selectionObj.AlbumTitle = Replace(CStr(dtSource.Rows(intCounter)("Album").ToString()), "&", "&&&")
+            myParent.selectionObj.ArtistName = Replace(dtSource.Rows(intCounter)("Artist").ToString(), "&", "&&&")
+            myParent.selectionObj.SongTitle = Replace(dtSource.Rows(intCounter)("Song").ToString(), "&", "&&&")
+            myParent.selectionObj.AlbumTitle = Replace(dtSource.Rows(intCounter)("Album").ToString(), "&", "&&&")
         Else
             myParent.selectionObj.ArtistName = "" : myParent.selectionObj.SongTitle = "" : myParent.selectionObj.AlbumTitle = ""
         End If

@@ -368,7 +368,7 @@ Public Class frmWhatsOn
                 sTemp = dt.Rows(intCtr).Item("Channel").ToString
                 ' Each blocked entry must contain "-" after position 3. The text between index 3
                 ' and that "-", trimmed, is the channel number, so "XM 42 - Name" gives 42.
-                iTemp = CInt(sTemp.Substring(3, sTemp.IndexOf("-") - 3).ToString.Trim)
+                iTemp = CInt(sTemp.Substring(3, sTemp.IndexOf("-") - 3).Trim)
                 ' MultiSelect is off and full rows are selected, so SelectedRows(0) is the row
                 ' that was double-clicked.
                 If CInt(gridWhatsOn(0, gridWhatsOn.SelectedRows(0).Index).Value.ToString) = iTemp Then
