@@ -1115,16 +1115,12 @@ Public Class frmController
             Dim y As Integer
             Dim startTransparent As Integer
             Dim userRegion As Region
-            Dim transColor As Color
             Dim intCount As Integer
             Dim regionRect As Rectangle = New Rectangle(0, 0, 0, 0)
             Dim tempMask As Region
             Dim tempUnion As Region
 
-            Dim imgImage As Bitmap = imgBitmap
-
             userRegion = New Region(regionRect)
-            transColor = TransparentColor
 
             For y = 0 To imgBitmap.Height - 1
                 ' Reset startTransparent for next row
@@ -1146,11 +1142,11 @@ Public Class frmController
                             userRegion.Union(tempMask)
                             tempMask = Nothing
                         End If
-                    ElseIf imgBitmap.GetPixel(x, y).Equals(transColor) = False Then
+                    ElseIf imgBitmap.GetPixel(x, y).Equals(TransparentColor) = False Then
                         If (startTransparent = -1) Then
                             startTransparent = x
                         End If
-                    ElseIf (imgBitmap.GetPixel(x, y).Equals(transColor) = True AndAlso startTransparent <> -1) Then
+                    ElseIf (imgBitmap.GetPixel(x, y).Equals(TransparentColor) = True AndAlso startTransparent <> -1) Then
                         ' Create rectangle from startTransparent to x 
 
                         intCount = x
@@ -1171,7 +1167,7 @@ Public Class frmController
                 Next
             Next
 
-            Me.BackgroundImage = imgImage
+            Me.BackgroundImage = imgBitmap
 
             Me.Region = userRegion.Clone
         End If

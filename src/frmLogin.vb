@@ -274,14 +274,12 @@ Public Class frmLogin
             pctInProgress.Show()
             Application.DoEvents()
 
-            Dim XPos, YPos, CW, CH As Integer
+            Dim XPos, CW As Integer
             'Instatiate Controller Form
             Dim frmMainController As New frmController
 
             XPos = Screen.PrimaryScreen.WorkingArea.Width
-            YPos = Screen.PrimaryScreen.WorkingArea.Height
             CW = frmMainController.Size.Width
-            CH = frmMainController.Size.Height
 
             'If chkDefault is set, store the ID and Password
             If blnUseDefault = False Then

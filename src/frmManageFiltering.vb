@@ -67,7 +67,6 @@ Public Class frmManageFiltering
 
     Private Sub ConfigureGridDisplay()
         Dim cellStyle As New DataGridViewCellStyle()
-        Dim colStyle As New DataGridViewCellStyle()
         Dim intLoop As Integer
 
         With cellStyle

@@ -57,7 +57,6 @@ Public Class frmManageMemory
         'Define some variables
         Dim myDGVPropsCellTag As New DataGridViewCellStyle
         Dim counter As Integer
-        Dim specialCellDefault As New DataGridViewCellStyle
 
         'Assign the new styles
         With myDGVPropsCellTag

@@ -56,7 +56,6 @@ Public Class frmManageNotifyMe
     End Sub
     Private Sub ConfigureGridDisplay()
         Dim myGridStyle As New DataGridViewCellStyle
-        Dim myGridColStyle As New DataGridViewCellStyle
         Dim intNumColumns As Integer
         Dim i As Integer
 

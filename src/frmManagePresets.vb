@@ -50,7 +50,6 @@ Public Class frmManagePresets
         Dim pct As PictureBox
         Dim intCounter As Integer
         Dim blnMatched As Boolean
-        Dim blnSelected As Boolean = False
         Dim strPosition As String = ""
         Dim strCategory As String = ""
         Dim strChannel As String = ""
@@ -109,7 +108,6 @@ Public Class frmManagePresets
                                 If Me.intSelPosition = CInt(strPosition) Then
                                     'The current Preset position matches that of the selected position.
                                     'Set the selected position to active.
-                                    blnSelected = True
                                     pct.BackgroundImage = My.Resources.Preset_Selected
                                     Me.lblPosition.Text = strPosition
                                     Me.lblCategory.Text = strCategory

@@ -82,7 +82,6 @@ Public Class frmProgramSchedule
 
         'Set grid display properties
         Dim styleGrid As New DataGridViewCellStyle()
-        Dim styleHeader As New DataGridViewCellStyle()
         Dim idx As Integer
 
         With styleGrid

@@ -35,8 +35,6 @@ Public Class frmReportGenerator
 
         Dim di As DirectoryInfo = Nothing
 
-        Dim fi As FileInfo = Nothing
-
         Dim strFileName As String = ""
         ' This local shadows the public field, so the field is read through Me.
         Dim strLogin As String = ""

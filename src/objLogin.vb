@@ -73,7 +73,6 @@ Public Class objLogin
         strLogin = str
         strP = EncryptDecrypt(strP)
 
-        Dim strYear As String
         If RSet.Tables(0).Rows.Count > 0 Then
             strLogin = RSet.Tables(0).Rows(0).Item("Login_ID").ToString()
             intLastChannel = RSet.Tables(0).Rows(0).Item("Channel_Last_Accessed").ToString()
@@ -136,7 +135,6 @@ Public Class objLogin
             If RSet.Tables(0).Rows(0).Item("Awaken_Alarm_Time").ToString() <> "" Then
                 dtAlarm = RSet.Tables(0).Rows(0).Item("Awaken_Alarm_Time").ToString()
             Else
-                strYear = Now.Year.ToString
                 dtAlarm = Format(Now.AddDays(1), "MM/dd/yyyy 00:00:00")
             End If
             strAlarmCategory = RSet.Tables(0).Rows(0).Item("Awaken_Category_Name").ToString()
@@ -551,7 +549,6 @@ Public Class objLogin
         Dim dsRecs As DataSet
         Dim intSelectionTypeID As Integer
         Dim intError As Integer
-        Dim blnSuccess As Boolean = True
         Dim strSQL As String
         Dim strUPDSQL As String
 
@@ -596,7 +593,6 @@ Public Class objLogin
 
     Public Function UpdateUserConfig(ByVal intWhich As Integer) As Integer
         Dim strSQL As String = ""
-        Dim strDBError As String
         Dim intError As Integer
         Dim DBAccess As New objDatabaseAccess()
         Dim strUpdSQL As String
@@ -746,7 +742,6 @@ Public Class objLogin
         Dim strCheckSQL As String
         Dim strInsertSQL As String = ""
         Dim RsetXM As DataSet = Nothing
-        Dim RsetDup As DataSet
         Dim i As Integer
         Dim intSelectionTypeID As Integer = DetermineSelectionTypeID(strType)
 
@@ -768,7 +763,7 @@ Public Class objLogin
         If strErrorMsg = "" Then
             If Not RsetXM Is Nothing Then
                 Dim DBAccess As New objDatabaseAccess()
-                Dim RsetDup2 As DataSet = Nothing
+                Dim RsetDup As DataSet = Nothing
                 DBAccess.OpenDatabase()
                 For i = 0 To RsetXM.Tables(0).Rows.Count() - 1
                     strCheckSQL = "SELECT COUNT(Login_ID) AS dupecount " & _
@@ -778,8 +773,8 @@ Public Class objLogin
                                             "        AND UCase(Artist_Name)='" & Replace(RsetXM.Tables(0).Rows(i).Item("Artist_Name").ToString().ToUpper(), "'", """") & "'" & _
                                             "        AND UCase(Song_Title)='" & _
                                                 Replace(RsetXM.Tables(0).Rows(i).Item("Song_Title").ToString().ToUpper(), "'", """") & "'"
-                    RsetDup2 = DBAccess.RetrieveRecords(strCheckSQL)
-                    If CInt(RsetDup2.Tables(0).Rows(0).Item("dupecount").ToString()) = 0 Then
+                    RsetDup = DBAccess.RetrieveRecords(strCheckSQL)
+                    If CInt(RsetDup.Tables(0).Rows(0).Item("dupecount").ToString()) = 0 Then
                         Select Case strType.ToUpper()
                             Case "MEMORY"
                                 strInsertSQL = "INSERT INTO xmodUserSelections " & _
@@ -803,8 +798,8 @@ Public Class objLogin
                 If Not DBAccess Is Nothing Then
                     DBAccess = Nothing
                 End If
-                If Not RsetDup2 Is Nothing Then
-                    RsetDup2.Dispose()
+                If Not RsetDup Is Nothing Then
+                    RsetDup.Dispose()
                 End If
             End If
 

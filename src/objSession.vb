@@ -519,7 +519,6 @@ Cleanup:
         Dim dsLastUpdate As DataSet
         Dim dtLastUpdate As Date
         Dim objValidations As New objValidations
-        Dim strTmp As String
 
         'Begin process logic
         dsChannelCheck = Nothing
@@ -554,8 +553,6 @@ Cleanup:
 
             'Insert the category, if there is no record
             If CInt(dsCategoryCheck.Tables(0).Rows(0).Item("cat_count").ToString) = 0 Then
-                strTmp = Replace(strCategory, "&", "")
-                strTmp = Replace(strTmp, " ", "").ToLower
                 strSQL = "INSERT INTO xmodCategories (category_name) " & _
                          "VALUES ('" & strCategory & "')"
                 Call objDB.ExecuteQuery(strSQL)

@@ -230,10 +230,9 @@ Public Class objValidations
 
         Next
 
-        ' Subtracting the negative adds it: C,C gives 12 * 16 + 12 = 204.
-        strRGB = ((iArrayOfHexLetters(0 + iHexLetterOfString) * 16) - (-iArrayOfHexLetters(1 + iHexLetterOfString))).ToString
-        strRGB = strRGB & "," & ((iArrayOfHexLetters(2 + iHexLetterOfString) * 16) - (-iArrayOfHexLetters(3 + iHexLetterOfString))).ToString
-        strRGB = strRGB & "," & ((iArrayOfHexLetters(4 + iHexLetterOfString) * 16) - (-iArrayOfHexLetters(5 + iHexLetterOfString))).ToString
+        strRGB = ((iArrayOfHexLetters(0 + iHexLetterOfString) * 16) + iArrayOfHexLetters(1 + iHexLetterOfString)).ToString
+        strRGB = strRGB & "," & ((iArrayOfHexLetters(2 + iHexLetterOfString) * 16) + iArrayOfHexLetters(3 + iHexLetterOfString)).ToString
+        strRGB = strRGB & "," & ((iArrayOfHexLetters(4 + iHexLetterOfString) * 16) + iArrayOfHexLetters(5 + iHexLetterOfString)).ToString
 
         ConvertHTMLColorsToRGB = strRGB
     End Function
@@ -242,7 +241,6 @@ Public Class objValidations
     Public Function ValidateAlphanumericString(ByVal strInput As String) As Boolean
         Dim iCount As Integer
         Dim AlphaNumString As String = "ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789"
-        Dim vBoolean As Boolean = True
 
         ' Only A-Z and 0-9 pass, compared after ToUpper; an empty string returns True.
         For iCount = 0 To strInput.Length - 1
@@ -251,7 +249,7 @@ Public Class objValidations
             End If
         Next
 
-        Return vBoolean
+        Return True
     End Function
 
 #End Region
