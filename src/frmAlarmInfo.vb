@@ -77,8 +77,7 @@ Public Class frmAlarmInfo
     End Sub
 
     ''' <summary>
-    ''' The close check uses a literal 5 rather than intDisplay, so the two must change together.
-    ''' The label shows 5 at load, then 4, 3, 2 and 1.
+    ''' The label shows intDisplay (5) at load, then 4, 3, 2 and 1.
     ''' </summary>
     Private Sub tmrClose_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrClose.Tick
 
@@ -86,14 +85,14 @@ Public Class frmAlarmInfo
         Me.intcounter += 1
 
         ' Check counter
-        If Me.intcounter = 5 Then
+        If Me.intcounter = Me.intDisplay Then
             ' Disable the close timer
             Me.tmrClose.Enabled = False
 
             ' Close
             Me.Close()
 
-        ElseIf Me.intcounter = 4 Then
+        ElseIf Me.intcounter = Me.intDisplay - 1 Then
             Me.lblStatus.Text = "Closing in " & (Me.intDisplay - Me.intcounter).ToString & " second..."
         Else
             Me.lblStatus.Text = "Closing in " & (Me.intDisplay - Me.intcounter).ToString & " seconds..."
