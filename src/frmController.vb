@@ -159,12 +159,12 @@ Public Class frmController
     End Sub
 
     Private Sub frmController_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        Dim blnResponse As DialogResult
+        Dim dlgResponse As DialogResult
 
         ' ^%+r -- Disables password protection for Channel filtering
         If e.Control And e.Alt And e.Shift And e.KeyCode = Keys.R Then
-            blnResponse = MessageBox.Show("This command will disable password protection for Channel filtering." & ControlChars.CrLf & "Do you wish to proceed?", "Channel Filtering Hard Disable", MessageBoxButtons.OKCancel, MessageBoxIcon.Information)
-            If blnResponse = DialogResult.OK Then
+            dlgResponse = MessageBox.Show("This command will disable password protection for Channel filtering." & ControlChars.CrLf & "Do you wish to proceed?", "Channel Filtering Hard Disable", MessageBoxButtons.OKCancel, MessageBoxIcon.Information)
+            If dlgResponse = DialogResult.OK Then
                 ' Only the account holder may: the password is checked by the service in a session of its own
                 If New objSession().EstablishURIConnection(loginObj.LoginID, frmInputbox.InputBox("Enter the password of this account:", "Channel Filtering Hard Disable", "")) <> "YES" Then
                     MessageBox.Show("Invalid password entered - Access denied.", "Channel Filtering Hard Disable", MessageBoxButtons.OK)
@@ -1098,9 +1098,9 @@ Public Class frmController
     Private Sub CheckForPreviousVersion()
         ' This procedure checks for data files existing from a previous version to make them importable.
         ' Depending upon the previous version (v1.01) and below, it determines which menu items are visible
-        Dim folder As New System.IO.FileInfo("C:\Program Files\XModule\XModuleDB.mdb")
+        Dim fiPreviousDB As New System.IO.FileInfo("C:\Program Files\XModule\XModuleDB.mdb")
 
-        If folder.Exists Then
+        If fiPreviousDB.Exists Then
             cMenuMemorySubC.Visible = True          ' Displays menu item for import from previous version
             cMenuNotifyMeSubC.Visible = True        ' Displays menu item for import from previous version
         Else                                        ' File doesn't exist

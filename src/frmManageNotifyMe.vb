@@ -109,16 +109,16 @@ Public Class frmManageNotifyMe
         End With
     End Sub
     Public Sub RefreshGridInfo()
-        Dim objSource1 As New BindingSource
+        Dim objSource As New BindingSource
         Dim i As Integer
 
         Me.Cursor = Cursors.WaitCursor
 
         'Bind the grid to the dataset.
-        objSource1.DataSource = loginObj.NMList.Tables(0)
+        objSource.DataSource = loginObj.NMList.Tables(0)
         ' Sorting needs a column named "Artist" in NMList.Tables(0).
-        objSource1.Sort = "Artist"
-        Me.gridNotifyMe.DataSource = objSource1
+        objSource.Sort = "Artist"
+        Me.gridNotifyMe.DataSource = objSource
 
         'Maintain grid configuration between table switches.
         Call ConfigureGridDisplay()

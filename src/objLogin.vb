@@ -8,7 +8,7 @@ Public Class objLogin
     Private dtLastLogin As Date
     Private strConnSpeed As String
     Private intWMPVolume As Integer
-    Private intMode As Integer
+    Private intMinimizeOnStart As Integer
     Private intAlwaysOnTop As Integer
     Private intSongPopup As Integer
     Private strEmail As String
@@ -46,7 +46,7 @@ Public Class objLogin
 
     End Sub
 
-    Public Sub New(ByVal str As String, ByVal strP As String, ByVal int As Integer)
+    Public Sub New(ByVal strLoginID As String, ByVal strPassword As String, ByVal intDefault As Integer)
         Dim DBAccess As New objDatabaseAccess()
         Dim RSet As DataSet
         Dim strSQL As String
@@ -59,7 +59,7 @@ Public Class objLogin
                     "      Featured_Artists_Enabled, Notify_Me_Enabled, Channel_Filtering_Enabled, Filtering_Locked, " & _
                     "      Awaken_Alarm_Time, Awaken_Category_Name, Awaken_Channel_ID " & _
                     "  FROM xmodUserConfiguration " & _
-                    "  WHERE UCase(Login_ID)='" & Replace(str.ToUpper(), "'", "''") & "'"
+                    "  WHERE UCase(Login_ID)='" & Replace(strLoginID.ToUpper(), "'", "''") & "'"
 
         DBAccess.OpenDatabase()
         RSet = DBAccess.RetrieveRecords(strSQL)
@@ -70,8 +70,8 @@ Public Class objLogin
             Exit Sub
         End If
 
-        strLogin = str
-        strP = EncryptDecrypt(strP)
+        strLogin = strLoginID
+        strPassword = EncryptDecrypt(strPassword)
 
         If RSet.Tables(0).Rows.Count > 0 Then
             strLogin = RSet.Tables(0).Rows(0).Item("Login_ID").ToString()
@@ -80,7 +80,7 @@ Public Class objLogin
             strConnSpeed = RSet.Tables(0).Rows(0).Item("Connection_Speed").ToString()
             intWMPVolume = RSet.Tables(0).Rows(0).Item("Playback_Volume").ToString()
             intAlwaysOnTop = RSet.Tables(0).Rows(0).Item("Always_On_Top").ToString()
-            intMode = RSet.Tables(0).Rows(0).Item("Minimize_On_Start").ToString()
+            intMinimizeOnStart = RSet.Tables(0).Rows(0).Item("Minimize_On_Start").ToString()
             If RSet.Tables(0).Rows(0).Item("Song_Popup_Enabled").ToString() <> "" Then
                 intSongPopup = RSet.Tables(0).Rows(0).Item("Song_Popup_Enabled").ToString()
             Else
@@ -149,31 +149,31 @@ Public Class objLogin
                 intCheckForUpdates = 0
             End If
             RetrieveFilteringPassword()
-            If int = 1 Then
+            If intDefault = 1 Then
                 strSQL = "UPDATE xmodAuthorizedUsers SET Default_Login=0 WHERE Default_Login=1"
                 DBAccess.ExecuteQuery(strSQL)
                 strSQL = "UPDATE xmodAuthorizedUsers " & _
-                            "SET Default_Login=1, Login_Password='" & Replace(strP.Trim, "'", "''") & "'" & _
-                            "   WHERE UCase(Login_ID)='" & Replace(str.ToUpper(), "'", "''") & "'"
+                            "SET Default_Login=1, Login_Password='" & Replace(strPassword.Trim, "'", "''") & "'" & _
+                            "   WHERE UCase(Login_ID)='" & Replace(strLoginID.ToUpper(), "'", "''") & "'"
                 DBAccess.ExecuteQuery(strSQL)
             End If
             strSQL = "UPDATE xmodUserConfiguration " & _
                         "   SET Date_Last_Accessed='" & Now.Date() & "'"
-            strSQL = strSQL & "    WHERE UCase(Login_ID)='" & Replace(str.ToUpper(), "'", "''") & "'"
+            strSQL = strSQL & "    WHERE UCase(Login_ID)='" & Replace(strLoginID.ToUpper(), "'", "''") & "'"
             DBAccess.ExecuteQuery(strSQL)
         Else
-            If int = 1 Then
+            If intDefault = 1 Then
                 strSQL = "UPDATE xmodAuthorizedUsers SET Default_Login=0 WHERE Default_Login=1"
                 DBAccess.ExecuteQuery(strSQL)
                 strSQL = "INSERT INTO xmodAuthorizedUsers " & _
                             "(Login_ID, Login_Password, Default_Login)" & _
                             "   " & _
-                            "VALUES('" & Replace(str, "'", "''") & "','" & Replace(strP.Trim, "'", "''") & "'," & int & ")"
+                            "VALUES('" & Replace(strLoginID, "'", "''") & "','" & Replace(strPassword.Trim, "'", "''") & "'," & intDefault & ")"
 
             Else
                 strSQL = "INSERT INTO xmodAuthorizedUsers " & _
                             "(Login_ID, Login_Password)" & _
-                            "   VALUES('" & Replace(str, "'", "''") & "','" & Replace(strP.Trim, "'", "''") & "')"
+                            "   VALUES('" & Replace(strLoginID, "'", "''") & "','" & Replace(strPassword.Trim, "'", "''") & "')"
             End If
             DBAccess.ExecuteQuery(strSQL)
             strSQL = "INSERT INTO xmodUserConfiguration(Login_ID, " & _
@@ -183,23 +183,23 @@ Public Class objLogin
                         "       Check_For_Updates, Tracker_Enabled, " & _
                         "       Featured_Artists_Enabled, Notify_Me_Enabled, Channel_Filtering_Enabled, Filtering_Locked, " & _
                         "       Awaken_Alarm_Time, Awaken_Category_Name, Awaken_Channel_ID) " & _
-                        " VALUES ('" & Replace(str, "'", "''") & "','" & DateTime.Now.Date() & "',7, " & _
+                        " VALUES ('" & Replace(strLoginID, "'", "''") & "','" & DateTime.Now.Date() & "',7, " & _
                         "      'high', 20, 1, 0, " & _
-                        "      '" & Replace(str, "'", "''") & "',1, 3, " & _
+                        "      '" & Replace(strLoginID, "'", "''") & "',1, 3, " & _
                         "      0, 0, " & _
                         "      0, 1, 0, 0, " & _
                         "      '" & Format(Now.AddDays(1), "MM/dd/yyyy 00:00:00") & "','Decades',7)"
 
-            strLogin = str
+            strLogin = strLoginID
             intLastChannel = 7
             dtLastLogin = Now
             strConnSpeed = "high"
             intWMPVolume = 20
             intAlwaysOnTop = 1
-            intMode = 0
+            intMinimizeOnStart = 0
             intSongPopup = 1
             intDuration = 3
-            strEmail = str
+            strEmail = strLoginID
             strSMTP = ""
             strOfflineMsg = "My XModule unit is currently off."
             strOnlineMsg = "My XModule tracker is not yet configured."
@@ -610,7 +610,7 @@ Public Class objLogin
             Case 0
                 strSQL = "SET Connection_Speed='" & Replace(strConnSpeed, "'", "''") & "', " & _
                       "      Always_On_Top=" & intAlwaysOnTop.ToString() & ", " & _
-                      "       Minimize_On_Start=" & intMode.ToString() & ", " & _
+                      "       Minimize_On_Start=" & intMinimizeOnStart.ToString() & ", " & _
                       "       Song_Popup_Enabled=" & intSongPopup.ToString() & ", " & _
                       "       Song_Popup_Duration=" & intDuration.ToString() & ", " & _
                       "       Featured_Artists_Enabled=" & intFeaturedNotify.ToString() & ", " & _
@@ -980,7 +980,7 @@ Public Class objLogin
 
     Public Property MinimizeOnStart() As Boolean
         Get
-            If intMode = 1 Then
+            If intMinimizeOnStart = 1 Then
                 Return True
             Else
                 Return False
@@ -988,9 +988,9 @@ Public Class objLogin
         End Get
         Set(ByVal Value As Boolean)
             If Value Then
-                intMode = 1
+                intMinimizeOnStart = 1
             Else
-                intMode = 0
+                intMinimizeOnStart = 0
             End If
         End Set
     End Property

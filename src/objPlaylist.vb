@@ -210,7 +210,7 @@ Public Class objPlaylist
 
     End Sub
 
-    Private Sub RetrievePlaylistInfo(ByVal strL As String, Optional ByVal strName As String = "", Optional ByVal intID As Integer = 0)
+    Private Sub RetrievePlaylistInfo(ByVal strLoginID As String, Optional ByVal strName As String = "", Optional ByVal intID As Integer = 0)
 
         Dim strSelect As String = ""
         Dim rsItems As DataSet = Nothing
@@ -226,7 +226,7 @@ Public Class objPlaylist
                     "                  FROM xmodChannels b " & _
                     "                 INNER JOIN xmodCategories c ON (b.Category_ID=c.Category_ID)) d " & _
                     "                      ON (a.Channel_ID = d.Channel_ID)  " & _
-                    " WHERE UCase(a.Login_ID)='" & Replace(strL.ToUpper, "'", "''") & "'"
+                    " WHERE UCase(a.Login_ID)='" & Replace(strLoginID.ToUpper, "'", "''") & "'"
 
         If Not strName.Trim = "" Then
             strSelect = strSelect & "       AND UCase(a.Playlist_Name)='" & Replace(strName.ToUpper, "'", """") & "'"

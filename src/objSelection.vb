@@ -45,7 +45,7 @@ Public Class objSelection
         Dim strSType As String
         Dim rsST As New objDatabaseAccess
         Dim dsST As DataSet
-        Dim intS As Integer
+        Dim intSelectionTypeID As Integer
 
         rsST.OpenDatabase()
         strSType = "SELECT Selection_Type_ID FROM xmodSelectionTypes WHERE UCase(Selection_Type_Name)='" & _
@@ -56,9 +56,9 @@ Public Class objSelection
         If Not dsST Is Nothing Then
             If dsST.Tables(0).Rows.Count > 0 Then
                 If IsNumeric(dsST.Tables(0).Rows(0).Item("Selection_Type_ID").ToString) Then
-                    intS = dsST.Tables(0).Rows(0).Item("Selection_Type_ID").ToString
+                    intSelectionTypeID = dsST.Tables(0).Rows(0).Item("Selection_Type_ID").ToString
                 Else
-                    intS = 0            'invalid selection type
+                    intSelectionTypeID = 0            'invalid selection type
                 End If
             End If
         End If
@@ -66,7 +66,7 @@ Public Class objSelection
         If Not dsST Is Nothing Then dsST.Dispose()
         rsST = Nothing
 
-        Return intS
+        Return intSelectionTypeID
 
     End Function
 
