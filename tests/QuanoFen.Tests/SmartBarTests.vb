@@ -381,6 +381,7 @@ Public Class SmartBarTests
         WaitFor(Function() Not bar.BackgroundWorker1.IsBusy)
         bar.blnInducePlayback = False
         bar.RefreshPlayback(bar.channelObj.ChannelID)
+        WaitFor(Function() Not bar.BackgroundWorker1.IsBusy) ' the session serves one request at a time
         Return bar.connObj.ParseXMLData(bar.connObj.DetermineChannelData("all"), True).Select("XM = " & intChannel)(0)
     End Function
 
