@@ -995,32 +995,32 @@ Public Class frmController
         End If
     End Sub
 
-    Public Sub UpdateTrackerImage(ByVal str As String)
+    Public Sub UpdateTrackerImage(ByVal strMessage As String)
         Dim intCharLoc As Integer
 
-        str = Replace(str, "<s>", Replace(selectionObj.SongTitle, "'", """"))
-        str = Replace(str, "<a>", Replace(selectionObj.ArtistName, "'", """"))
-        str = Replace(str, "<chid>", "XM " & channelObj.ChannelID.ToString)
-        str = Replace(str, "<chname>", Replace(channelObj.ChannelName, "'", """"))
+        strMessage = Replace(strMessage, "<s>", Replace(selectionObj.SongTitle, "'", """"))
+        strMessage = Replace(strMessage, "<a>", Replace(selectionObj.ArtistName, "'", """"))
+        strMessage = Replace(strMessage, "<chid>", "XM " & channelObj.ChannelID.ToString)
+        strMessage = Replace(strMessage, "<chname>", Replace(channelObj.ChannelName, "'", """"))
 
         intCharLoc = InStr(loginObj.LoginID & "@", "@")
-        connObj.RefreshTrackerImage(Mid(loginObj.LoginID, 1, intCharLoc - 1).Trim, str)
+        connObj.RefreshTrackerImage(Mid(loginObj.LoginID, 1, intCharLoc - 1).Trim, strMessage)
     End Sub
 
     Public Sub SetSystrayIconTooltip()
-        Dim str As String = selectionObj.ArtistName & " - " & selectionObj.SongTitle
-        str = Replace(str, "&", "&&&")      'Works to correctly display the string without the trailing letter following the & symbol not being underlined
+        Dim strTooltip As String = selectionObj.ArtistName & " - " & selectionObj.SongTitle
+        strTooltip = Replace(strTooltip, "&", "&&&")      'Works to correctly display the string without the trailing letter following the & symbol not being underlined
 
         With NotifyIcon2
             ' Updates the Systray Icon ToolTip with the currently playing song
-            If str.Trim.Length > 55 Then
+            If strTooltip.Trim.Length > 55 Then
                 If Replace(selectionObj.SongTitle.Trim, "&", "&&&").Length < 55 Then
                     .Text = Replace(selectionObj.SongTitle.Trim, "&", "&&&")
                 Else
                     .Text = "Now Playing - XM" & channelObj.ChannelID & ": " & Replace(channelObj.ChannelName.Trim, "&", "&&&")
                 End If
             Else
-                .Text = str
+                .Text = strTooltip
             End If
 
         End With

@@ -338,14 +338,14 @@ Public Class objChannel
 
     End Function
 
-    Public Function DeleteFromBlockedChannels(ByVal str As String, ByVal strLogin As String) As Integer
+    Public Function DeleteFromBlockedChannels(ByVal strChannelIDs As String, ByVal strLogin As String) As Integer
         'Accepts a string of comma delimited Channel_ID values, reads each and deletes from the database
         'and returns success (0) or failure (160 flag)
         Dim objDBA As New objDatabaseAccess     'Local DB access object
         Dim strSQL As String      'Contains the current SQL string being executed
         Dim intChID As Integer
-        Dim intPos1 As Integer    'Starting point (position) in str
-        Dim intPos2 As Integer    'Ending point (position) in str
+        Dim intPos1 As Integer    'Starting point (position) in strChannelIDs
+        Dim intPos2 As Integer    'Ending point (position) in strChannelIDs
 
         objDBA.OpenDatabase()
 
@@ -353,13 +353,13 @@ Public Class objChannel
         ' "5,12," deletes 5 and 12, but "5,12" deletes only 5. An empty or non-numeric item makes
         ' CInt throw.
         intPos1 = 0                     'Initialize the start point at the first character in the string
-        intPos2 = InStr(intPos1 + 1, str, ",")  'Find the first comma
+        intPos2 = InStr(intPos1 + 1, strChannelIDs, ",")  'Find the first comma
 
         While intPos2 > 0
             ' intPos1 is the previous comma, or 0 at the start. The item runs from the next
             ' character up to the current comma. For "5,12," the second pass has commas at 2 and 5
-            ' and reads Mid(str, 3, 2) = "12".
-            intChID = CInt(Mid(str, intPos1 + 1, intPos2 - intPos1 - 1))  'pull substring from string
+            ' and reads Mid(strChannelIDs, 3, 2) = "12".
+            intChID = CInt(Mid(strChannelIDs, intPos1 + 1, intPos2 - intPos1 - 1))  'pull substring from string
             strSQL = "DELETE FROM xmodBlockedChannels" & _
                      " WHERE Channel_ID=" & intChID & _
                      " AND UCase(Login_ID)='" & strLogin.ToUpper.Replace("'", "''") & "'"
@@ -373,7 +373,7 @@ Public Class objChannel
                 Return 160                          'Let's get the heck outta here!
             End If
             intPos1 = intPos2                       'Set the new position at the current comma location
-            intPos2 = InStr(intPos1 + 1, str, ",")   'Find the next comma
+            intPos2 = InStr(intPos1 + 1, strChannelIDs, ",")   'Find the next comma
         End While
 
         DeleteFromBlockedChannels = 0               'Delete operation successful!
