@@ -90,8 +90,8 @@ Public Class frmChannelGuide
     Private Sub ConfigureGridDisplay()
 
         ' Configure the dgv
-        Dim c As New System.Windows.Forms.DataGridViewCellStyle
-        With c
+        Dim cellStyle As New System.Windows.Forms.DataGridViewCellStyle
+        With cellStyle
             .BackColor = Color.FromArgb(254, 213, 214)
             .ForeColor = SystemColors.ControlText
             .Font = New Font("Letter Gothic MT", 8)
@@ -110,14 +110,14 @@ Public Class frmChannelGuide
             .ColumnHeadersVisible = True
             .ShowCellToolTips = True
             .GridColor = Color.White
-            .DefaultCellStyle = c
+            .DefaultCellStyle = cellStyle
             .SelectionMode = DataGridViewSelectionMode.FullRowSelect
             .MultiSelect = False
             .RowHeadersVisible = False
 
             ' Style each column and turn off sorting
             For i As Integer = 0 To Me.gridChannels.Columns.Count - 1
-                .Columns(i).DefaultCellStyle = c
+                .Columns(i).DefaultCellStyle = cellStyle
                 ' With user sorting off, the ModChannel order set in RefreshGridInfo is the only
                 ' order shown.
                 .Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
@@ -249,10 +249,10 @@ Public Class frmChannelGuide
         End If
 
         ' Check the channel explicit state and format
-        Dim strState As Integer = CInt(Val(Me.gridChannels(5, e.RowIndex).Value.ToString))
+        Dim intExplicit As Integer = CInt(Val(Me.gridChannels(5, e.RowIndex).Value.ToString))
         ' This runs for every cell, so a value of 1 shades the whole row in the form's own
         ' background colour.
-        If strState = 1 Then
+        If intExplicit = 1 Then
             ' This is an explicit channel and highlighted
             e.CellStyle.BackColor = Color.FromArgb(113, 0, 0)
             e.CellStyle.ForeColor = Color.White
@@ -261,7 +261,7 @@ Public Class frmChannelGuide
     End Sub
 
     ' This provides tooltip for the main channel grid
-    Private Sub gridWhatsOn_CellToolTipTextNeeded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellToolTipTextNeededEventArgs) Handles gridChannels.CellToolTipTextNeeded
+    Private Sub gridChannels_CellToolTipTextNeeded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellToolTipTextNeededEventArgs) Handles gridChannels.CellToolTipTextNeeded
 
         ' If row index -1 exit
         If e.RowIndex = -1 Then

@@ -139,7 +139,7 @@ Public Class frmManageFeatured
         Dim dsSongs As DataSet
         Dim intCnt As Integer
         Dim strValue As String
-        Dim strSong As String
+        Dim strSongArtist As String
         Dim strSongList As String
         Dim strMessage As String
 
@@ -188,13 +188,13 @@ Public Class frmManageFeatured
                 'Get Notify Me list for the current user to ensure no conflicts exist:
                 dsSongs = loginObj.NMList
                 strSongList = ""
-                strSong = ""
+                strSongArtist = ""
                 For intCnt = 0 To dsSongs.Tables(0).Rows.Count - 1
                     ' The Notify Me artist is trimmed, upper-cased and has apostrophes turned into
                     ' double quotes, so it compares in the same stored form as strArtist and both
                     ' variations.
-                    strSong = Replace(dsSongs.Tables(0).Rows(intCnt).Item("Artist").ToString.Trim.ToUpper, "'", """")
-                    If strSong = strArtist.Trim.ToUpper Or strSong = strVariation1.Trim.ToUpper Or strSong = strVariation2.Trim.ToUpper Then
+                    strSongArtist = Replace(dsSongs.Tables(0).Rows(intCnt).Item("Artist").ToString.Trim.ToUpper, "'", """")
+                    If strSongArtist = strArtist.Trim.ToUpper Or strSongArtist = strVariation1.Trim.ToUpper Or strSongArtist = strVariation2.Trim.ToUpper Then
                         strSongList = strSongList & vbCrLf & Replace(dsSongs.Tables(0).Rows(intCnt).Item("Artist").ToString, """", "'") & " - " & Replace(dsSongs.Tables(0).Rows(intCnt).Item("Song").ToString, """", "'")
                     End If
                 Next intCnt
@@ -204,12 +204,12 @@ Public Class frmManageFeatured
                         ''For each matching Artist, delete the corresponding song record in DB and notify the
                         ''player code if the currently selected player is the same:
                         For intCnt = 0 To dsSongs.Tables(0).Rows.Count - 1
-                            strSong = Replace(dsSongs.Tables(0).Rows(intCnt).Item("Artist").ToString.Trim.ToUpper, "'", """")
+                            strSongArtist = Replace(dsSongs.Tables(0).Rows(intCnt).Item("Artist").ToString.Trim.ToUpper, "'", """")
                             strValue = Replace(dsSongs.Tables(0).Rows(intCnt).Item("Song").ToString.Trim, "'", """")
                             ' If none of the three cases matches, intReturn keeps its last value,
                             ' which is zero or less at this point, so the check below passes and
                             ' the loop moves on.
-                            Select Case strSong
+                            Select Case strSongArtist
                                 Case strArtist.Trim.ToUpper
                                     intReturn = selectionObj.DeleteSelection(loginObj.LoginID, "Notify_Me", strArtist, strValue, "")
                                 Case strVariation1.Trim.ToUpper

@@ -121,7 +121,7 @@ Public Class frmManageFiltering
     ''' whenever the list is not empty.
     ''' </summary>
     Public Sub RefreshGridInfo()
-        Dim lngRowCount As Integer
+        Dim intRowCount As Integer
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -130,9 +130,9 @@ Public Class frmManageFiltering
         gridFiltered.DataSource = bindSource
         Call ConfigureGridDisplay()
 
-        lngRowCount = gridFiltered.BindingContext(gridFiltered.DataSource, gridFiltered.DataMember).Count
+        intRowCount = gridFiltered.BindingContext(gridFiltered.DataSource, gridFiltered.DataMember).Count
 
-        If lngRowCount > 0 Then
+        If intRowCount > 0 Then
             gridFiltered.Rows(0).Selected = True
             ' Setting Position makes row 0 the CurrentRow selected on the next line.
             gridFiltered.BindingContext(gridFiltered.DataSource).Position = 0
@@ -286,7 +286,7 @@ Public Class frmManageFiltering
     Private Sub cboFilterType_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboFilterType.SelectedIndexChanged
         Dim objChnnl As objChannel
         Dim strChnl As String
-        Dim intChnlID, lngTemp, intLoop As Integer
+        Dim intChnlID, intResult, intLoop As Integer
         Dim blnErr As Boolean
         Dim blnSaveList As Boolean = False
 
@@ -341,10 +341,10 @@ Public Class frmManageFiltering
         For intLoop = 0 To dtFilter.Rows.Count - 1
             strChnl = dtFilter.Rows(intLoop).Item("Channel").ToString
             intChnlID = CInt(strChnl.Substring(3, strChnl.IndexOf("-") - 3).Trim)
-            lngTemp = objChnnl.AddToBlockedChannelsList(intChnlID, loginObj.LoginID)
+            intResult = objChnnl.AddToBlockedChannelsList(intChnlID, loginObj.LoginID)
             ' Any positive return counts as failure. The loop stops there, and channels already
             ' added stay in the blocked list.
-            If lngTemp > 0 Then
+            If intResult > 0 Then
                 blnErr = True
                 Exit For
             End If
@@ -411,17 +411,17 @@ Public Class frmManageFiltering
     End Sub
 
     Private Sub btnAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnAdd.Click
-        Dim lngErr As Integer
+        Dim intError As Integer
         Dim objChnnl As objChannel
 
         'Add selected channel to list of those to be blocked
         If cboChannel.SelectedIndex = -1 OrElse cboChannel.Text.Trim = "" Then Exit Sub
 
         objChnnl = New objChannel
-        lngErr = objChnnl.AddToBlockedChannelsList(CInt(cboChannel.SelectedItem.itemvalue.ToString), loginObj.LoginID)
-        If lngErr > 0 Then
+        intError = objChnnl.AddToBlockedChannelsList(CInt(cboChannel.SelectedItem.itemvalue.ToString), loginObj.LoginID)
+        If intError > 0 Then
             Dim strErrMsg As String = ""
-            Select Case lngErr
+            Select Case intError
                 Case 150 'prob setting selected to blocked
                     strErrMsg = "The attempt to mark the selected channel(s) as blocked failed. Please try again."
                 Case 151 'already blocked
@@ -445,7 +445,7 @@ Public Class frmManageFiltering
     Private Sub btnRemove_Click(sender As System.Object, e As System.EventArgs) Handles btnRemove.Click
         Dim objChnnl As objChannel
         Dim strWork, strTemp As String
-        Dim intLoop, lngTemp, intChnlID As Integer
+        Dim intLoop, intResult, intChnlID As Integer
         strWork = ""
         objChnnl = New objChannel
 
@@ -472,11 +472,11 @@ Public Class frmManageFiltering
 
         ' All selected channels are removed in one call; 160 is the only failure code given a
         ' message.
-        lngTemp = objChnnl.DeleteFromBlockedChannels(strWork, loginObj.LoginID)
+        intResult = objChnnl.DeleteFromBlockedChannels(strWork, loginObj.LoginID)
 
-        If lngTemp > 0 Then
+        If intResult > 0 Then
             Dim strErrMsg As String = ""
-            Select Case lngTemp
+            Select Case intResult
                 Case 160
                     strErrMsg = "Deselection of the selected channel(s) failed. Please try again."
             End Select

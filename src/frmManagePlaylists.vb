@@ -111,7 +111,7 @@ Public Class frmManagePlaylists
         End If
     End Sub
 
-    Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
+    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
 
         Dim intResult As Integer
 
@@ -331,7 +331,7 @@ Public Class frmManagePlaylists
         End If
     End Sub
 
-    Private Sub gridMemory_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles gridItems.CellFormatting
+    Private Sub gridItems_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles gridItems.CellFormatting
         If Not e.Value Is Nothing Then
             Dim strValue As String = ""
             If e.ColumnIndex = 0 Then
@@ -350,7 +350,7 @@ Public Class frmManagePlaylists
         End If
     End Sub
 
-    Private Sub gridMemory_CellToolTipTextNeeded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellToolTipTextNeededEventArgs) Handles gridItems.CellToolTipTextNeeded
+    Private Sub gridItems_CellToolTipTextNeeded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellToolTipTextNeededEventArgs) Handles gridItems.CellToolTipTextNeeded
         Dim strArtist As String, strSong As String, strAlbum As String
         ' Row index -1 is the column header row, which gets no tooltip.
         If e.RowIndex = -1 Then Exit Sub

@@ -16,7 +16,7 @@ Public Class frmProgramSchedule
     Private htiRow As Integer = -1
     Private objTooltipGrid As ToolTip
 
-    Private Sub frmWhatsOn_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmProgramSchedule_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Set TopMost property
         Me.TopMost = myParent.loginObj.AlwaysOnTop
@@ -70,7 +70,7 @@ Public Class frmProgramSchedule
 
     End Sub
 
-    Private Sub frmWhatsOn_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmProgramSchedule_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         'Clean-up
         If objTooltipGrid IsNot Nothing Then objTooltipGrid.Dispose()
