@@ -118,7 +118,7 @@ Public Class frmReportGenerator
 
             With CrExportOptions
                 .ExportDestinationType = ExportDestinationType.DiskFile
-                .ExportFormatType = ExportFormatType.[PortableDocFormat]
+                .ExportFormatType = ExportFormatType.PortableDocFormat
                 .DestinationOptions = CrDiskFileDestinationOptions
                 .FormatOptions = CrFormatTypeOptions
             End With
